@@ -1,0 +1,54 @@
+Partial Class Form1
+    Inherits DevExpress.XtraBars.Ribbon.RibbonForm
+
+    Friend WithEvents BarStaticItem1 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents edMyCode As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents txtMyCode As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents BarStaticItem2 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarStaticItem3 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents edMyPass As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents txtMyPass As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents edMyAFM As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents txtMyAfm As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents RibbonPageGroup2 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BarStaticItem4 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents edReqAFM As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryOTEArea As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents RibbonPage2 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RibbonPageGroup1 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents BarCmdSubmit As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents DockManager1 As DevExpress.XtraBars.Docking.DockManager
+    Friend WithEvents DockPanel1 As DevExpress.XtraBars.Docking.DockPanel
+    Friend WithEvents DockPanel1_Container As DevExpress.XtraBars.Docking.ControlContainer
+    Friend WithEvents OTESearchName As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup3 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents DockPanel2 As DevExpress.XtraBars.Docking.DockPanel
+    Friend WithEvents DockPanel2_Container As DevExpress.XtraBars.Docking.ControlContainer
+    Friend WithEvents DocumentManager1 As DevExpress.XtraBars.Docking2010.DocumentManager
+    Friend WithEvents TabbedView1 As DevExpress.XtraBars.Docking2010.Views.Tabbed.TabbedView
+    Friend WithEvents OTEName As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemOTEName As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents OTEKindOfFirm As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemOTEKindOfFirm As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents OTEArea As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents OTEInsertName As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents OTEInsertArea As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents OTEInsertKindOfFirm As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RepositoryItemReqAFM As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents GoogleInsertToMaps As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup4 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents GoogleInsertToSearch As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents GoogleTextNormal As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemTextNormal As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents GoogleTextMaps As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemTextMaps As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents GoogleSearchNormal As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents GoogleInsertToYouTube As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents GoogleTextYouTube As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemTextYouTube As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents GoogleSearchMaps As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup5 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents ImageCollection1 As DevExpress.Utils.ImageCollection
+    Friend WithEvents row As DevExpress.XtraVerticalGrid.Rows.EditorRow
+    Friend WithEvents row1 As DevExpress.XtraVerticalGrid.Rows.EditorRow
+End Class

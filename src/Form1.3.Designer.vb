@@ -1,0 +1,55 @@
+Partial Class Form1
+    Inherits DevExpress.XtraBars.Ribbon.RibbonForm
+
+    Friend WithEvents row2 As DevExpress.XtraVerticalGrid.Rows.EditorRow
+    Friend WithEvents row3 As DevExpress.XtraVerticalGrid.Rows.EditorRow
+    Friend WithEvents row4 As DevExpress.XtraVerticalGrid.Rows.EditorRow
+    Friend WithEvents row5 As DevExpress.XtraVerticalGrid.Rows.EditorRow
+    Friend WithEvents row6 As DevExpress.XtraVerticalGrid.Rows.EditorRow
+    Friend WithEvents row7 As DevExpress.XtraVerticalGrid.Rows.EditorRow
+    Friend WithEvents row8 As DevExpress.XtraVerticalGrid.Rows.EditorRow
+    Friend WithEvents row9 As DevExpress.XtraVerticalGrid.Rows.EditorRow
+    Friend WithEvents row10 As DevExpress.XtraVerticalGrid.Rows.EditorRow
+    Friend WithEvents row11 As DevExpress.XtraVerticalGrid.Rows.EditorRow
+    Friend WithEvents row12 As DevExpress.XtraVerticalGrid.Rows.EditorRow
+    Friend WithEvents row13 As DevExpress.XtraVerticalGrid.Rows.EditorRow
+    Friend WithEvents VGridControl1 As DevExpress.XtraVerticalGrid.VGridControl
+    Friend WithEvents BarButtonItem11 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem12 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarSubItem1 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents cmdExportAsText As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdExportAsCsv As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem16 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdExportAsPdf As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarStaticItem8 As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents edSetSkin As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents SkinComboBox As DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
+    Friend WithEvents BarButtonItem13 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents OTESearchKindOfFirm As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdClipAsTable As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents WebBrowser2 As System.Windows.Forms.WebBrowser
+    Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents cmdGoFF As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmdGoBack As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmdGoHome As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripTextURL As System.Windows.Forms.ToolStripTextBox
+    Friend WithEvents cmdOpenBrowserProc As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmdGo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents BarButtonItem1 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem2 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarSubItem2 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents GoogleSearchYouTube1 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents GoogleSearchYouTube2 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdPrintPreviewhtml As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdPrintHrml As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdShowPrintDialog As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarButtonItem3 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents cmdSaveCode As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem5 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem7 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem8 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem9 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonItem4 As DevExpress.XtraBars.BarButtonItem
+End Class
