@@ -48,8 +48,8 @@ Partial Public Class Form1
             ' working area, offset by a quarter. On 1920x1040 at 0,0 this gives 1440x780 at
             ' 480,260, ending exactly at the bottom-right corner.
             If savedLocation.X = -1 And savedLocation.Y = -1 Then
-                Width = targetScreen.WorkingArea.Width \ 4 * 3
-                Height = targetScreen.WorkingArea.Height \ 4 * 3
+                Width = (targetScreen.WorkingArea.Width \ 4) * 3
+                Height = (targetScreen.WorkingArea.Height \ 4) * 3
                 Left = CInt(targetScreen.WorkingArea.Left + targetScreen.WorkingArea.Width / 4)
                 Top = CInt(targetScreen.WorkingArea.Top + targetScreen.WorkingArea.Height / 4)
             Else

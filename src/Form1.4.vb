@@ -112,7 +112,7 @@ Partial Public Class Form1
     Private Function GetDataFromWeb() As Boolean
         ' Security check Protocol
         System.Net.ServicePointManager.SecurityProtocol = SecurityProtocolType.Tls12
-        Dim url As String = "https://www1.gsis.gr/webtax2/wsgsis/RgWsPublic/RgWsPublicPort?WSDL"
+        Dim url As String = My.Settings.RgWsPublicUrl
         '
         If DockPanel1.CanSelect = True Then
             DockPanel1.Select()

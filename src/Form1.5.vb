@@ -14,14 +14,6 @@ Imports DevExpress.XtraBars.Ribbon
 Partial Public Class Form1
     Inherits DevExpress.XtraBars.Ribbon.RibbonForm
 
-    ''' <summary>
-    ''' The news page URL. NewsBrowser_Navigating matches it by its "/news.html" part.
-    ''' </summary>
-    Const infoUrl As String = "http://www.supportdesk.example/appsupport/adv/news.html"
-    Const aboutUrl As String = "http://www.supportdesk.example/appsupport/hlp/about.html"
-    Const helpUrl As String = "http://www.supportdesk.example/appsupport/hlp/help.html"
-    Const ApphelpUrl As String = "http://supportdesk.example/appsupport/apphelp/help.html"
-
     'Required by the Windows Form Designer
 
     Private Sub RepositoryItemTextMaps_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles RepositoryItemTextMaps.KeyDown
@@ -64,8 +56,11 @@ Partial Public Class Form1
     Private Sub ToolStrip1_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles ToolStrip1.Paint
         Try
             ' Stretches the address box to end at the Go button. It is done on each paint so it
-            ' follows resizes; layout errors are ignored.
-            ToolStripTextURL.Width = cmdGo.Bounds.Left - ToolStripTextURL.Bounds.Left
+            ' follows resizes, but only when the width differs: under Mono setting the same width
+            ' repaints the strip, which would paint again without end. Layout errors are ignored.
+            If ToolStripTextURL.Width <> cmdGo.Bounds.Left - ToolStripTextURL.Bounds.Left Then
+                ToolStripTextURL.Width = cmdGo.Bounds.Left - ToolStripTextURL.Bounds.Left
+            End If
         Catch ex As Exception
 
         End Try

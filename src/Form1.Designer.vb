@@ -157,7 +157,7 @@ Partial Public Class Form1
         Me.BarButtonItem10 = New DevExpress.XtraBars.BarButtonItem()
         Me.cmdGetHelp = New DevExpress.XtraBars.BarButtonItem()
         Me.BarStaticItemWait = New DevExpress.XtraBars.BarStaticItem()
-        Me.cmdTalvaRio = New DevExpress.XtraBars.BarButtonItem()
+        Me.cmdTaxView = New DevExpress.XtraBars.BarButtonItem()
         Me.cmdMso = New DevExpress.XtraBars.BarButtonItem()
         Me.edRepairBrowserEmulation = New DevExpress.XtraBars.BarButtonItem()
         Me.BarButtonGroup1 = New DevExpress.XtraBars.BarButtonGroup()
@@ -288,7 +288,7 @@ Partial Public Class Form1
         Me.ribbonControl1.ApplicationCaption = "Smart Search"
         Me.ribbonControl1.ColorScheme = DevExpress.XtraBars.Ribbon.RibbonControlColorScheme.Blue
         Me.ribbonControl1.ExpandCollapseItem.Id = 0
-        Me.ribbonControl1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.ribbonControl1.ExpandCollapseItem, Me.BarStaticItem1, Me.edMyCode, Me.BarStaticItem2, Me.BarStaticItem3, Me.edMyPass, Me.edMyAFM, Me.BarStaticItem4, Me.edReqAFM, Me.BarCmdSubmit, Me.OTESearchName, Me.OTEName, Me.OTEKindOfFirm, Me.OTEArea, Me.OTEInsertName, Me.OTEInsertArea, Me.OTEInsertKindOfFirm, Me.GoogleInsertToMaps, Me.GoogleInsertToSearch, Me.GoogleTextNormal, Me.GoogleTextMaps, Me.GoogleSearchNormal, Me.GoogleInsertToYouTube, Me.GoogleTextYouTube, Me.GoogleSearchMaps, Me.BarButtonItem11, Me.BarButtonItem12, Me.BarSubItem1, Me.cmdExportAsText, Me.cmdExportAsCsv, Me.BarButtonItem16, Me.cmdExportAsPdf, Me.BarStaticItem8, Me.edSetSkin, Me.BarButtonItem13, Me.OTESearchKindOfFirm, Me.cmdClipAsTable, Me.BarButtonItem1, Me.BarButtonItem2, Me.BarSubItem2, Me.GoogleSearchYouTube1, Me.GoogleSearchYouTube2, Me.BarButtonItem3, Me.cmdSaveCode, Me.BarButtonItem5, Me.BarButtonItem7, Me.BarButtonItem8, Me.BarButtonItem9, Me.cmdPrintPreviewhtml, Me.cmdPrintHrml, Me.cmdShowPrintDialog, Me.BarButtonItem4, Me.BarButtonItem6, Me.BarButtonItem10, Me.cmdGetHelp, Me.BarStaticItemWait, Me.cmdTalvaRio, Me.cmdMso, Me.edRepairBrowserEmulation, Me.BarButtonGroup1, Me.BarButtonGroup2, Me.BarEditItem1, Me.BarEditItem2, Me.BarEditItem3, Me.BarCheckInternBrowsing, Me.cmdHelp})
+        Me.ribbonControl1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.ribbonControl1.ExpandCollapseItem, Me.BarStaticItem1, Me.edMyCode, Me.BarStaticItem2, Me.BarStaticItem3, Me.edMyPass, Me.edMyAFM, Me.BarStaticItem4, Me.edReqAFM, Me.BarCmdSubmit, Me.OTESearchName, Me.OTEName, Me.OTEKindOfFirm, Me.OTEArea, Me.OTEInsertName, Me.OTEInsertArea, Me.OTEInsertKindOfFirm, Me.GoogleInsertToMaps, Me.GoogleInsertToSearch, Me.GoogleTextNormal, Me.GoogleTextMaps, Me.GoogleSearchNormal, Me.GoogleInsertToYouTube, Me.GoogleTextYouTube, Me.GoogleSearchMaps, Me.BarButtonItem11, Me.BarButtonItem12, Me.BarSubItem1, Me.cmdExportAsText, Me.cmdExportAsCsv, Me.BarButtonItem16, Me.cmdExportAsPdf, Me.BarStaticItem8, Me.edSetSkin, Me.BarButtonItem13, Me.OTESearchKindOfFirm, Me.cmdClipAsTable, Me.BarButtonItem1, Me.BarButtonItem2, Me.BarSubItem2, Me.GoogleSearchYouTube1, Me.GoogleSearchYouTube2, Me.BarButtonItem3, Me.cmdSaveCode, Me.BarButtonItem5, Me.BarButtonItem7, Me.BarButtonItem8, Me.BarButtonItem9, Me.cmdPrintPreviewhtml, Me.cmdPrintHrml, Me.cmdShowPrintDialog, Me.BarButtonItem4, Me.BarButtonItem6, Me.BarButtonItem10, Me.cmdGetHelp, Me.BarStaticItemWait, Me.cmdTaxView, Me.cmdMso, Me.edRepairBrowserEmulation, Me.BarButtonGroup1, Me.BarButtonGroup2, Me.BarEditItem1, Me.BarEditItem2, Me.BarEditItem3, Me.BarCheckInternBrowsing, Me.cmdHelp})
         Me.ribbonControl1.Location = New System.Drawing.Point(0, 0)
         Me.ribbonControl1.MaxItemId = 1
         Me.ribbonControl1.Name = "ribbonControl1"
@@ -1032,13 +1032,13 @@ Partial Public Class Form1
         Me.BarStaticItemWait.TextAlignment = System.Drawing.StringAlignment.Near
         Me.BarStaticItemWait.Visibility = DevExpress.XtraBars.BarItemVisibility.OnlyInCustomizing
         '
-        'cmdTalvaRio
+        'cmdTaxView
         '
-        Me.cmdTalvaRio.Caption = " fiscalnotes.example"
-        Me.cmdTalvaRio.Glyph = My.Resources.Resources.fakos
-        Me.cmdTalvaRio.Id = 23
-        Me.cmdTalvaRio.Name = "cmdTalvaRio"
-        Me.cmdTalvaRio.RibbonStyle = DevExpress.XtraBars.Ribbon.RibbonItemStyles.Large
+        Me.cmdTaxView.Caption = " fiscalnotes.example"
+        Me.cmdTaxView.Glyph = My.Resources.Resources.fakos
+        Me.cmdTaxView.Id = 23
+        Me.cmdTaxView.Name = "cmdTaxView"
+        Me.cmdTaxView.RibbonStyle = DevExpress.XtraBars.Ribbon.RibbonItemStyles.Large
         '
         'cmdMso
         '
@@ -1220,7 +1220,7 @@ Partial Public Class Form1
         '
         'RibbonPageGroup7
         '
-        Me.RibbonPageGroup7.ItemLinks.Add(Me.cmdTalvaRio)
+        Me.RibbonPageGroup7.ItemLinks.Add(Me.cmdTaxView)
         Me.RibbonPageGroup7.ItemLinks.Add(Me.cmdMso)
         Me.RibbonPageGroup7.Name = "RibbonPageGroup7"
         Me.RibbonPageGroup7.ShowCaptionButton = False

@@ -10,9 +10,9 @@ Namespace My
     Friend Module MySettingsProperty
         
         <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
-        Friend ReadOnly Property Settings() As Global.SmartSearch.Settings
+        Friend ReadOnly Property Settings() As Global.SmartSearch.My.MySettings
             Get
-                Return Global.SmartSearch.Settings.Default
+                Return Global.SmartSearch.My.MySettings.Default
             End Get
         End Property
     End Module
