@@ -231,15 +231,14 @@ Namespace DevExpress.XtraBars.Docking
             Dim texts = XtraLocalizer(Of DockManagerStringId).Active
             For Each b In CustomHeaderButtons.OfType(Of CustomHeaderButton)()
                 Dim button = b
-                Dim tip = If(b.SuperTip Is Nothing, b.Caption, b.SuperTip.ToString())
-                AddButton(If(String.IsNullOrEmpty(b.Caption) AndAlso b.SuperTip IsNot Nothing, b.SuperTip.Title, b.Caption), tip, Sub() RaiseEvent CustomButtonClick(Me, New ButtonEventArgs(button)))
+                AddButton(b.Caption, b.Image, If(b.SuperTip Is Nothing, b.Caption, b.SuperTip.ToString()), Sub() RaiseEvent CustomButtonClick(Me, New ButtonEventArgs(button)))
             Next
-            If Options.ShowAutoHideButton Then AddButton("_", texts.GetLocalizedString(DockManagerStringId.AutoHideCaption), Sub() Visibility = DockVisibility.AutoHide)
-            If Options.ShowCloseButton Then AddButton("×", texts.GetLocalizedString(DockManagerStringId.CloseCaption), AddressOf Close)
+            If Options.ShowAutoHideButton Then AddButton("_", Nothing, texts.GetLocalizedString(DockManagerStringId.AutoHideCaption), Sub() Visibility = DockVisibility.AutoHide)
+            If Options.ShowCloseButton Then AddButton("×", Nothing, texts.GetLocalizedString(DockManagerStringId.CloseCaption), AddressOf Close)
         End Sub
 
-        Private Sub AddButton(text As String, tip As String, action As Action)
-            Dim b As New Button With {.Text = text, .AutoSize = True, .FlatStyle = FlatStyle.Flat, .Height = 22}
+        Private Sub AddButton(text As String, image As Image, tip As String, action As Action)
+            Dim b As New Button With {.Text = text, .Image = image, .Size = New Size(24, 22), .FlatStyle = FlatStyle.Flat, .Margin = New Padding(1)}
             tips.SetToolTip(b, tip)
             AddHandler b.Click, Sub() action()
             buttons.Controls.Add(b)

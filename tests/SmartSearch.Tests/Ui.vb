@@ -60,6 +60,28 @@ Friend Module Ui
         Return messages
     End Function
 
+    ' A lookup as the user makes it: the credentials, a tax number, "Αναζήτηση"; gives the messages shown.
+    Friend Function LookUp(form As Global.SmartSearch.Form1, afm As String, Optional user As String = "demo") As List(Of String)
+        StandIn.Use()
+        form.edMyCode.EditValue = user
+        form.edMyPass.EditValue = "demo123"
+        form.edMyAFM.EditValue = "094770184"
+        form.edReqAFM.EditValue = afm
+        Return Answering(Sub()
+                             form.BarCmdSubmit.PerformClick()
+                             PumpUntil(Function() Not form.Timer1.Enabled AndAlso Not form.Timer2.Enabled)
+                         End Sub)
+    End Function
+
+    ' Calls a private member of the form as the program's own code calls it.
+    Friend Function CallPrivate(target As Object, name As String, ParamArray args() As Object) As Object
+        Return target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, args)
+    End Function
+
+    Friend Function PrivateField(target As Object, name As String) As Object
+        Return target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target)
+    End Function
+
     Friend Function Descendants(parent As Control) As List(Of Control)
         Dim all As New List(Of Control)
         For Each c As Control In parent.Controls
