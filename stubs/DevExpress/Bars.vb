@@ -284,21 +284,14 @@ Namespace DevExpress.XtraBars
     End Class
 
     Public Class PopupMenu
-        Inherits Component
-        Implements ISupportInitialize
+        Inherits ComponentBase
 
         Public Sub New(container As IContainer)
-            container.Add(Me)
+            MyBase.New(container)
         End Sub
 
         Public Property Name As String
         Public Property Ribbon As Ribbon.RibbonControl
-
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
-        End Sub
     End Class
 
 End Namespace

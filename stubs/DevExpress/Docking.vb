@@ -40,23 +40,16 @@ Namespace DevExpress.XtraBars.Docking
     End Class
 
     Public Class DockManager
-        Inherits Component
-        Implements ISupportInitialize
+        Inherits ComponentBase
 
         Public Sub New(container As IContainer)
-            container.Add(Me)
+            MyBase.New(container)
         End Sub
 
         Public ReadOnly Property DockingOptions As New DockingOptions
         Public Property Form As ContainerControl
         Public ReadOnly Property RootPanels As New List(Of DockPanel)
         Public ReadOnly Property TopZIndexControls As New List(Of String)
-
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
-        End Sub
     End Class
 
     Public Class DockPanelOptions
@@ -233,7 +226,7 @@ Namespace DevExpress.XtraBars.Docking
                 Dim button = b
                 AddButton(b.Caption, b.Image, If(b.SuperTip Is Nothing, b.Caption, b.SuperTip.ToString()), Sub() RaiseEvent CustomButtonClick(Me, New ButtonEventArgs(button)))
             Next
-            If Options.ShowAutoHideButton Then AddButton("_", Nothing, texts.GetLocalizedString(DockManagerStringId.AutoHideCaption), Sub() Visibility = DockVisibility.AutoHide)
+            If Options.ShowAutoHideButton Then AddButton("–", Nothing, texts.GetLocalizedString(DockManagerStringId.AutoHideCaption), Sub() Visibility = DockVisibility.AutoHide)
             If Options.ShowCloseButton Then AddButton("×", Nothing, texts.GetLocalizedString(DockManagerStringId.CloseCaption), AddressOf Close)
         End Sub
 
@@ -300,14 +293,13 @@ Namespace DevExpress.XtraBars.Docking2010
 
     ' Shows the dock panels docked as documents in its view, on its container control.
     Public Class DocumentManager
-        Inherits Component
-        Implements ISupportInitialize
+        Inherits ComponentBase
 
         Private Shared ReadOnly managers As New Runtime.CompilerServices.ConditionalWeakTable(Of Control, DocumentManager)
         Private _container As ContainerControl
 
         Public Sub New(container As IContainer)
-            container.Add(Me)
+            MyBase.New(container)
         End Sub
 
         Public Property View As Views.BaseView
@@ -329,12 +321,6 @@ Namespace DevExpress.XtraBars.Docking2010
             If form IsNot Nothing Then managers.TryGetValue(form, manager)
             Return manager
         End Function
-
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
-        End Sub
     End Class
 
 End Namespace
@@ -342,16 +328,13 @@ End Namespace
 Namespace DevExpress.XtraBars.Docking2010.Views
 
     Public MustInherit Class BaseView
-        Inherits Component
-        Implements ISupportInitialize
+        Inherits ComponentBase
+
+        Protected Sub New(container As IContainer)
+            MyBase.New(container)
+        End Sub
 
         Friend MustOverride Sub AddDocument(container As Control, panel As Docking.DockPanel)
-
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
-        End Sub
     End Class
 
 End Namespace
@@ -365,7 +348,7 @@ Namespace DevExpress.XtraBars.Docking2010.Views.Tabbed
         Private tabs As TabControl
 
         Public Sub New(container As IContainer)
-            container.Add(Me)
+            MyBase.New(container)
         End Sub
 
         Friend Overrides Sub AddDocument(container As Control, panel As Docking.DockPanel)

@@ -174,8 +174,7 @@ Namespace DevExpress.XtraEditors.Repository
 
     ' Describes an editor; a bar edit item shows the editor that its repository item makes.
     Public Class RepositoryItem
-        Inherits Component
-        Implements ISupportInitialize
+        Inherits Utils.ComponentBase
 
         Public Property Name As String
         Public Property AutoHeight As Boolean
@@ -193,12 +192,6 @@ Namespace DevExpress.XtraEditors.Repository
 
         Friend Overridable Sub ShowValue(editor As Control, value As Object)
             editor.Text = If(value Is Nothing, "", value.ToString())
-        End Sub
-
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
     End Class
 

@@ -77,6 +77,26 @@ Namespace DevExpress.Utils
         End Function
     End Class
 
+    ' The stand-in's base for the designer's components: added to the form's container, with
+    ' nothing to do at the designer's BeginInit and EndInit.
+    Public MustInherit Class ComponentBase
+        Inherits Component
+        Implements ISupportInitialize
+
+        Protected Sub New()
+        End Sub
+
+        Protected Sub New(container As IContainer)
+            container.Add(Me)
+        End Sub
+
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
     Public Class ImageCollectionStreamer
     End Class
 
@@ -96,11 +116,10 @@ Namespace DevExpress.Utils
     End Class
 
     Public Class ImageCollection
-        Inherits Component
-        Implements ISupportInitialize
+        Inherits ComponentBase
 
         Public Sub New(container As IContainer)
-            container.Add(Me)
+            MyBase.New(container)
         End Sub
 
         Public Property ImageStream As ImageCollectionStreamer
@@ -116,12 +135,6 @@ Namespace DevExpress.Utils
             list.Images.AddRange(Images.ToArray())
             Return list
         End Function
-
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
-        End Sub
     End Class
 
 End Namespace

@@ -91,7 +91,8 @@ Namespace DevExpress.XtraVerticalGrid
             Dim row = CType(e.Node.Tag, BaseRow)
             Dim font = If(e.Node.NodeFont, tree.Font)
             TextRenderer.DrawText(e.Graphics, row.Properties.Caption, font, New Point(e.Bounds.Left, e.Bounds.Top), tree.ForeColor)
-            TextRenderer.DrawText(e.Graphics, Convert.ToString(row.Properties.Value), tree.Font, New Point(Math.Max(e.Bounds.Left + 8, RowHeaderWidth), e.Bounds.Top), tree.ForeColor)
+            Dim valueLeft = Math.Max(RowHeaderWidth, e.Bounds.Left + TextRenderer.MeasureText(If(row.Properties.Caption, ""), font).Width + 8)
+            TextRenderer.DrawText(e.Graphics, Convert.ToString(row.Properties.Value), tree.Font, New Point(valueLeft, e.Bounds.Top), tree.ForeColor)
         End Sub
 
         ' Writes the visible rows, one a line: caption and value, tab-separated for text,
