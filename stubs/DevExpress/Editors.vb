@@ -69,6 +69,7 @@ Namespace DevExpress.XtraEditors
         Inherits TextBox
 
         Public Sub New()
+            ContextMenu = Nothing ' Mono's TextBox holds a menu of its own, which a right-click shows before ContextMenuStrip
             ContextMenuStrip = New ContextMenuStrip()
             AddHandler ContextMenuStrip.Opening, AddressOf MenuOpening
         End Sub

@@ -115,9 +115,16 @@ Public Class ItemTests
     Public Sub TheLibrarysOwnMenusSpeakGreek()
         Dim form = StartMainForm()
         Dim field = Descendants(form).OfType(Of TextEdit)().First()
-        field.ContextMenuStrip.Show(field, Point.Empty)
-        Assert.Equal({"Αναίρεση", "", "Αποκοπή", "Αντιγραφή", "Επικόλληση", "Διαγραφή", "", "Επιλογή όλων"}, field.ContextMenuStrip.Items.Cast(Of ToolStripItem)().Select(Function(i) i.Text))
-        field.ContextMenuStrip.Close()
+        Dim shown As String() = Nothing
+        form.BeginInvoke(Sub() ' runs once the right-click's menu is open
+                             shown = field.ContextMenuStrip.Items.Cast(Of ToolStripItem)().Where(Function(i) field.ContextMenuStrip.Visible).Select(Function(i) i.Text).ToArray()
+                             If field.ContextMenuStrip.Visible Then field.ContextMenuStrip.Close() Else CallPrivate(GetType(Control).GetField("context_menu", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(field), "Hide") ' Mono's own menu
+                         End Sub)
+        For Each msg In {&H204, &H205} ' a right-click as the field receives it: button down, button up
+            CallPrivate(field, "WndProc", Message.Create(field.Handle, msg, New IntPtr(2), New IntPtr(5 << 16 Or 5)))
+        Next
+        PumpUntil(Function() shown IsNot Nothing)
+        Assert.Equal({"Αναίρεση", "", "Αποκοπή", "Αντιγραφή", "Επικόλληση", "Διαγραφή", "", "Επιλογή όλων"}, shown)
         form.Ribbon.ContextMenuStrip.Show(form.Ribbon, Point.Empty)
         Assert.Equal("Ελαχιστοποίηση κορδέλας", form.Ribbon.ContextMenuStrip.Items(0).Text)
         form.Ribbon.ContextMenuStrip.Close()
