@@ -13,39 +13,25 @@ Namespace DevExpress.XtraBars
     End Enum
 
     Public Enum BarItemEventFireMode
-        [Default]
         Immediate
     End Enum
 
     Public Enum BarItemPaintStyle
-        Standard
         CaptionGlyph
     End Enum
 
     Public Enum BarLinkUserDefines
-        None
         Caption
         PaintStyle
     End Enum
 
     Public Class BarShortcut
         Public Sub New(key As Keys)
-            Me.Key = key
         End Sub
-
-        Public ReadOnly Property Key As Keys
     End Class
 
     Public Class ItemClickEventArgs
         Inherits EventArgs
-
-        Public Sub New(item As BarItem, link As BarItemLink)
-            Me.Item = item
-            Me.Link = link
-        End Sub
-
-        Public ReadOnly Property Item As BarItem
-        Public ReadOnly Property Link As BarItemLink
     End Class
 
     Public Delegate Sub ItemClickEventHandler(sender As Object, e As ItemClickEventArgs)
@@ -95,7 +81,7 @@ Namespace DevExpress.XtraBars
         End Sub
 
         Friend Overridable Sub OnClick(link As BarItemLink)
-            RaiseEvent ItemClick(Me, New ItemClickEventArgs(Me, link))
+            RaiseEvent ItemClick(Me, New ItemClickEventArgs())
         End Sub
 
         ' The caption, or for an item without one the title of its tool tip.
@@ -260,13 +246,11 @@ Namespace DevExpress.XtraBars
     End Class
 
     Public Class BarItemLink
-        Friend Sub New(item As BarItem, keyTip As String)
+        Friend Sub New(item As BarItem)
             Me.Item = item
-            Me.KeyTip = keyTip
         End Sub
 
         Public ReadOnly Property Item As BarItem
-        Public ReadOnly Property KeyTip As String
     End Class
 
     Public Class BarItemLinkCollection
@@ -277,7 +261,7 @@ Namespace DevExpress.XtraBars
         End Function
 
         Public Overloads Function Add(item As BarItem, keyTip As String) As BarItemLink
-            Dim link As New BarItemLink(item, keyTip)
+            Dim link As New BarItemLink(item)
             MyBase.Add(link)
             Return link
         End Function

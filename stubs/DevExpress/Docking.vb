@@ -7,9 +7,6 @@ Imports DevExpress.XtraBars.Docking2010
 Namespace DevExpress.XtraBars.Docking
 
     Public Enum DockingStyle
-        Float
-        Top
-        Bottom
         Left
         Right
         Fill
@@ -53,16 +50,16 @@ Namespace DevExpress.XtraBars.Docking
     End Class
 
     Public Class DockPanelOptions
-        Public Property AllowDockAsTabbedDocument As Boolean = True
-        Public Property AllowDockBottom As Boolean = True
-        Public Property AllowDockFill As Boolean = True
-        Public Property AllowDockLeft As Boolean = True
-        Public Property AllowDockRight As Boolean = True
-        Public Property AllowDockTop As Boolean = True
-        Public Property AllowFloating As Boolean = True
-        Public Property FloatOnDblClick As Boolean = True
+        Public Property AllowDockAsTabbedDocument As Boolean
+        Public Property AllowDockBottom As Boolean
+        Public Property AllowDockFill As Boolean
+        Public Property AllowDockLeft As Boolean
+        Public Property AllowDockRight As Boolean
+        Public Property AllowDockTop As Boolean
+        Public Property AllowFloating As Boolean
+        Public Property FloatOnDblClick As Boolean
         Public Property ShowAutoHideButton As Boolean = True
-        Public Property ShowCloseButton As Boolean = True
+        Public Property ShowCloseButton As Boolean
     End Class
 
     Public Class DockPanelEventArgs
@@ -152,7 +149,7 @@ Namespace DevExpress.XtraBars.Docking
             End Get
             Set(value As DockingStyle)
                 _dock = value
-                MyBase.Dock = {DockStyle.None, DockStyle.Top, DockStyle.Bottom, DockStyle.Left, DockStyle.Right, DockStyle.Fill}(value)
+                MyBase.Dock = {DockStyle.Left, DockStyle.Right, DockStyle.Fill}(value)
             End Set
         End Property
 
@@ -218,16 +215,14 @@ Namespace DevExpress.XtraBars.Docking
             If TypeOf Parent Is TabPage Then Parent.Text = Text
         End Sub
 
-        ' The header buttons: the custom ones, then auto-hide and close as the options allow.
+        ' The header buttons: the custom ones, then auto-hide as the options allow.
         Protected Overrides Sub OnCreateControl()
             MyBase.OnCreateControl()
             Dim texts = XtraLocalizer(Of DockManagerStringId).Active
             For Each b In CustomHeaderButtons.OfType(Of CustomHeaderButton)()
-                Dim button = b
-                AddButton(b.Caption, b.Image, If(b.SuperTip Is Nothing, b.Caption, b.SuperTip.ToString()), Sub() RaiseEvent CustomButtonClick(Me, New ButtonEventArgs(button)))
+                AddButton(b.Caption, b.Image, If(b.SuperTip Is Nothing, b.Caption, b.SuperTip.ToString()), Sub() RaiseEvent CustomButtonClick(Me, New ButtonEventArgs()))
             Next
             If Options.ShowAutoHideButton Then AddButton("–", Nothing, texts.GetLocalizedString(DockManagerStringId.AutoHideCaption), Sub() Visibility = DockVisibility.AutoHide)
-            If Options.ShowCloseButton Then AddButton("×", Nothing, texts.GetLocalizedString(DockManagerStringId.CloseCaption), AddressOf Close)
         End Sub
 
         Private Sub AddButton(text As String, image As Image, tip As String, action As Action)
@@ -261,12 +256,6 @@ Namespace DevExpress.XtraBars.Docking2010
 
     Public Class ButtonEventArgs
         Inherits EventArgs
-
-        Public Sub New(button As IButton)
-            Me.Button = button
-        End Sub
-
-        Public ReadOnly Property Button As IButton
     End Class
 
     Public Delegate Sub ButtonEventHandler(sender As Object, e As ButtonEventArgs)

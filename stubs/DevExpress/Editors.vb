@@ -7,8 +7,6 @@ Imports DevExpress.XtraEditors.Controls
 Namespace DevExpress.XtraEditors.Controls
 
     Public Enum BorderStyles
-        [Default]
-        NoBorder
         Flat
     End Enum
 
@@ -17,7 +15,6 @@ Namespace DevExpress.XtraEditors.Controls
     End Enum
 
     Public Enum ProgressViewStyle
-        Broken
         Solid
     End Enum
 
@@ -60,7 +57,6 @@ End Namespace
 Namespace DevExpress.XtraEditors
 
     Public Enum FormBorderEffect
-        [Default]
         None
     End Enum
 
@@ -137,10 +133,7 @@ Namespace DevExpress.XtraEditors
             End Set
         End Property
 
-        Public Property Value As Integer
-            Get
-                Return CInt(_value)
-            End Get
+        Public WriteOnly Property Value As Integer
             Set(value As Integer)
                 EditValue = value
             End Set
@@ -168,7 +161,6 @@ End Namespace
 Namespace DevExpress.XtraEditors.Repository
 
     Public Enum ScrollThumbStyle
-        Rectangle
         ArrowDownRight
     End Enum
 
@@ -239,16 +231,6 @@ Namespace DevExpress.XtraEditors.Repository
 
     Public Class RepositoryItemToggleSwitch
         Inherits RepositoryItem
-
-        Friend Overrides Function CreateEditor(item As BarEditItem) As Control
-            Dim editor As New CheckBox With {.AutoSize = True}
-            AddHandler editor.CheckedChanged, Sub() item.SetValueFromEditor(editor.Checked)
-            Return editor
-        End Function
-
-        Friend Overrides Sub ShowValue(editor As Control, value As Object)
-            CType(editor, CheckBox).Checked = value IsNot Nothing AndAlso CBool(value)
-        End Sub
     End Class
 
     Public Class RepositoryItemRichTextEdit
@@ -269,13 +251,13 @@ Namespace DevExpress.XtraEditors.Repository
         Inherits RepositoryItem
 
         Public Property AllowMouseWheel As Boolean
-        Public Property LargeChange As Integer = 10
-        Public Property Maximum As Integer = 10
+        Public Property LargeChange As Integer
+        Public Property Maximum As Integer
         Public Property Middle As Integer
         Public Property Minimum As Integer
         Public Property ScrollThumbStyle As ScrollThumbStyle
         Public Property ShowValueToolTip As Boolean
-        Public Property SmallChange As Integer = 1
+        Public Property SmallChange As Integer
     End Class
 
 End Namespace

@@ -8,28 +8,23 @@ Imports DevExpress.XtraEditors.Repository
 Namespace DevExpress.XtraBars.Ribbon
 
     Public Enum RibbonControlColorScheme
-        [Default]
         Blue
     End Enum
 
     Public Enum RibbonControlStyle
-        [Default]
         Office2013
     End Enum
 
     <Flags>
     Public Enum RibbonItemStyles
-        [Default] = 0
         Large = 1
     End Enum
 
     Public Enum BackstageViewShowRibbonItems
-        None
         All
     End Enum
 
     Public Enum BackstageViewStyle
-        [Default]
         Office2013
     End Enum
 
@@ -222,12 +217,6 @@ Namespace DevExpress.XtraBars.Ribbon
 
     Public Class BackstageViewItemEventArgs
         Inherits EventArgs
-
-        Public Sub New(item As BackstageViewItemBase)
-            Me.Item = item
-        End Sub
-
-        Public ReadOnly Property Item As BackstageViewItemBase
     End Class
 
     Public Delegate Sub BackstageViewItemEventHandler(sender As Object, e As BackstageViewItemEventArgs)
@@ -319,7 +308,7 @@ Namespace DevExpress.XtraBars.Ribbon
 
         Friend Overrides Sub OnClick(owner As BackstageViewControl)
             If CloseBackstageViewOnClick Then owner.Visible = False
-            RaiseEvent ItemClick(owner, New BackstageViewItemEventArgs(Me))
+            RaiseEvent ItemClick(owner, New BackstageViewItemEventArgs())
         End Sub
     End Class
 
@@ -338,7 +327,7 @@ Namespace DevExpress.XtraBars.Ribbon
             Set(value As Boolean)
                 If value = _selected Then Return
                 _selected = value
-                RaiseEvent SelectedChanged(Me, New BackstageViewItemEventArgs(Me))
+                RaiseEvent SelectedChanged(Me, New BackstageViewItemEventArgs())
             End Set
         End Property
 

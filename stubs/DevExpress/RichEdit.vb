@@ -47,7 +47,6 @@ Namespace DevExpress.XtraRichEdit
                 gfx.DrawString(String.Join("   ", cells), font, XBrushes.Black, 40, y)
                 y += 16
             Next
-            If page Is Nothing Then document.AddPage()
             If gfx IsNot Nothing Then gfx.Dispose()
             document.Save(fileName)
         End Sub

@@ -6,14 +6,10 @@ Namespace DevExpress.Utils
     Public Enum DefaultBoolean
         [True]
         [False]
-        [Default]
     End Enum
 
     Public Enum HorzAlignment
-        [Default]
-        Near
         Center
-        Far
     End Enum
 
     Public Class AppearanceOptions

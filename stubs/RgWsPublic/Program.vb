@@ -8,13 +8,12 @@ Module Program
     Const NsRgw As String = "http://gr/gsis/rgwspublic/RgWsPublic.wsdl"
     Const NsWsse As String = "http://docs.oasis-open.org/wss/2004/01/oasis-200401-wss-wssecurity-secext-1.0.xsd"
 
-    ReadOnly BasicFields As String() = {"afm", "doy", "doyDescr", "INiFlagDescr", "deactivationFlag", "deactivationFlagDescr",
+    ReadOnly BasicFields As String() = {"afm", "doyDescr", "INiFlagDescr", "deactivationFlag",
         "firmFlagDescr", "onomasia", "commerTitle", "legalStatusDescr", "postalAddress", "postalAddressNo",
         "postalZipCode", "postalAreaDescription", "registDate", "stopDate"}
 
     ReadOnly Utf8 As New UTF8Encoding(False)
     Dim BaseDir As String = AppDomain.CurrentDomain.BaseDirectory
-    Dim CallSeq As Long = CLng(DateTime.Now.ToString("yyMMdd")) * 100000
 
     Sub Main(args As String())
         Dim port As Integer = 8731
@@ -41,11 +40,7 @@ Module Program
     Sub Handle(ctx As HttpListenerContext)
         Dim req = ctx.Request
         Console.WriteLine(req.HttpMethod & " " & req.RawUrl)
-        Select Case req.HttpMethod
-            Case "POST" : Soap(ctx)
-            Case "GET", "HEAD" : Site(ctx)
-            Case Else : Send(ctx, 405, "text/plain; charset=utf-8", Utf8.GetBytes("method not allowed"))
-        End Select
+        If req.HttpMethod = "POST" Then Soap(ctx) Else Site(ctx)
     End Sub
 
     Sub Send(ctx As HttpListenerContext, status As Integer, contentType As String, body As Byte())
@@ -53,7 +48,7 @@ Module Program
         resp.StatusCode = status
         resp.ContentType = contentType
         resp.ContentLength64 = body.Length
-        If ctx.Request.HttpMethod <> "HEAD" Then resp.OutputStream.Write(body, 0, body.Length)
+        resp.OutputStream.Write(body, 0, body.Length)
         resp.OutputStream.Close()
     End Sub
 
@@ -71,19 +66,11 @@ Module Program
             body = reader.ReadToEnd()
         End Using
         Dim doc As New XmlDocument()
-        Try
-            doc.LoadXml(body)
-        Catch ex As XmlException
-            SendFault(ctx, "The request is not well-formed XML: " & ex.Message) : Return
-        End Try
+        doc.LoadXml(body)
         Dim user = FirstText(doc, "Username", NsWsse)
         Dim pass = FirstText(doc, "Password", NsWsse)
         Dim afmBy = FirstText(doc, "afmCalledBy", NsRgw)
         Dim afmFor = FirstText(doc, "afmCalledFor", NsRgw)
-        If doc.GetElementsByTagName("rgWsPublicAfmMethod", NsRgw).Count = 0 OrElse user Is Nothing OrElse
-           pass Is Nothing OrElse afmBy Is Nothing OrElse afmFor Is Nothing Then
-            SendFault(ctx, "The request is not an rgWsPublicAfmMethod call with a UsernameToken.") : Return
-        End If
 
         Dim data As New XmlDocument()
         data.Load(Path.Combine(BaseDir, "data.xml"))
@@ -107,7 +94,6 @@ Module Program
             End If
         End If
         Console.WriteLine("  look-up " & afmFor & " by " & afmBy & ": " & If(errCode = "", "found", errCode))
-        CallSeq += 1
         Send(ctx, 200, "text/xml; charset=utf-8", BuildAnswer(business, errCode, errDescr))
     End Sub
 
@@ -138,7 +124,6 @@ Module Program
                 Next
             End If
             w.WriteEndElement()
-            w.WriteElementString("pCallSeqId_out", CallSeq.ToString())
             w.WriteStartElement("pErrorRec_out")
             w.WriteElementString("m", "errorDescr", NsRgw, errDescr)
             w.WriteElementString("m", "errorCode", NsRgw, errCode)
@@ -152,24 +137,9 @@ Module Program
         Select Case kind
             Case "1" : Return "ΚΥΡΙΑ"
             Case "2" : Return "ΔΕΥΤΕΡΕΥΟΥΣΑ"
-            Case "3" : Return "ΛΟΙΠΗ"
-            Case "4" : Return "ΒΟΗΘΗΤΙΚΗ"
             Case Else : Return ""
         End Select
     End Function
-
-    Sub SendFault(ctx As HttpListenerContext, message As String)
-        Dim ms As New MemoryStream()
-        Using w = XmlWriter.Create(ms, New XmlWriterSettings With {.Encoding = Utf8})
-            w.WriteStartElement("env", "Envelope", NsEnv)
-            w.WriteStartElement("env", "Body", NsEnv)
-            w.WriteStartElement("env", "Fault", NsEnv)
-            w.WriteElementString("faultcode", "env:Client")
-            w.WriteElementString("faultstring", message)
-            w.WriteEndElement() : w.WriteEndElement() : w.WriteEndElement()
-        End Using
-        Send(ctx, 500, "text/xml; charset=utf-8", ms.ToArray())
-    End Sub
 
     ' ---------- support site ----------
 
@@ -178,27 +148,11 @@ Module Program
         Dim root = Path.GetFullPath(Path.Combine(BaseDir, "site"))
         Dim rel = Uri.UnescapeDataString(ctx.Request.Url.AbsolutePath).TrimStart("/"c).Replace("/"c, Path.DirectorySeparatorChar)
         Dim file = Path.GetFullPath(Path.Combine(root, rel))
-        If Directory.Exists(file) Then file = Path.Combine(file, "index.html")
         If Not file.StartsWith(root & Path.DirectorySeparatorChar) OrElse Not IO.File.Exists(file) Then
             Send(ctx, 404, "text/html; charset=utf-8", Utf8.GetBytes("<html><body><h1>404 - Δεν βρέθηκε</h1></body></html>"))
             Return
         End If
-        Send(ctx, 200, ContentTypeOf(file), IO.File.ReadAllBytes(file))
+        Send(ctx, 200, "text/html; charset=utf-8", IO.File.ReadAllBytes(file))
     End Sub
-
-    Function ContentTypeOf(file As String) As String
-        Select Case Path.GetExtension(file).ToLowerInvariant()
-            Case ".html", ".htm" : Return "text/html; charset=utf-8"
-            Case ".css" : Return "text/css; charset=utf-8"
-            Case ".js" : Return "application/javascript; charset=utf-8"
-            Case ".txt" : Return "text/plain; charset=utf-8"
-            Case ".xml" : Return "text/xml; charset=utf-8"
-            Case ".png" : Return "image/png"
-            Case ".gif" : Return "image/gif"
-            Case ".jpg", ".jpeg" : Return "image/jpeg"
-            Case ".ico" : Return "image/x-icon"
-            Case Else : Return "application/octet-stream"
-        End Select
-    End Function
 
 End Module
