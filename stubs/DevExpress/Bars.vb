@@ -77,10 +77,10 @@ Namespace DevExpress.XtraBars
         End Property
 
         Public Sub PerformClick()
-            OnClick(Nothing)
+            OnClick()
         End Sub
 
-        Friend Overridable Sub OnClick(link As BarItemLink)
+        Friend Overridable Sub OnClick()
             RaiseEvent ItemClick(Me, New ItemClickEventArgs())
         End Sub
 
@@ -92,24 +92,24 @@ Namespace DevExpress.XtraBars
             End Get
         End Property
 
-        Friend Function Show(link As BarItemLink, tips As ToolTip) As Control
-            Dim c = MakeControl(link)
+        Friend Function Show(tips As ToolTip) As Control
+            Dim c = MakeControl()
             If SuperTip IsNot Nothing Then tips.SetToolTip(c, SuperTip.ToString())
             Shown.Add(c)
             UpdateControl(c)
             Return c
         End Function
 
-        Protected Overridable Function MakeControl(link As BarItemLink) As Control
+        Protected Overridable Function MakeControl() As Control
             Dim large = (RibbonStyle And Ribbon.RibbonItemStyles.Large) <> 0
             Dim b As New Button With {.Text = DisplayText, .Image = Glyph,
                 .TextImageRelation = If(large, TextImageRelation.ImageAboveText, TextImageRelation.ImageBeforeText)}
-            AddHandler b.Click, Sub() OnControlClick(link, b)
+            AddHandler b.Click, Sub() OnControlClick(b)
             Return b
         End Function
 
-        Protected Overridable Sub OnControlClick(link As BarItemLink, c As Control)
-            OnClick(link)
+        Protected Overridable Sub OnControlClick(c As Control)
+            OnClick()
         End Sub
 
         Protected Overridable Sub UpdateControl(c As Control)
@@ -131,7 +131,7 @@ Namespace DevExpress.XtraBars
         Public Property TextAlignment As StringAlignment
         Public Property LeftIndent As Integer
 
-        Protected Overrides Function MakeControl(link As BarItemLink) As Control
+        Protected Overrides Function MakeControl() As Control
             Return New Label With {.Text = DisplayText, .TextAlign = ContentAlignment.MiddleLeft, .Padding = New Padding(LeftIndent, 0, 0, 0)}
         End Function
 
@@ -159,14 +159,14 @@ Namespace DevExpress.XtraBars
             End Set
         End Property
 
-        Friend Overrides Sub OnClick(link As BarItemLink)
+        Friend Overrides Sub OnClick()
             Checked = Not Checked
-            MyBase.OnClick(link)
+            MyBase.OnClick()
         End Sub
 
-        Protected Overrides Function MakeControl(link As BarItemLink) As Control
+        Protected Overrides Function MakeControl() As Control
             Dim c As New CheckBox With {.Text = DisplayText, .Checked = _checked, .AutoCheck = False}
-            AddHandler c.Click, Sub() OnClick(link)
+            AddHandler c.Click, Sub() OnClick()
             Return c
         End Function
     End Class
@@ -177,11 +177,11 @@ Namespace DevExpress.XtraBars
 
         Public ReadOnly Property LinksPersistInfo As New List(Of LinkPersistInfo)
 
-        Protected Overrides Sub OnControlClick(link As BarItemLink, c As Control)
+        Protected Overrides Sub OnControlClick(c As Control)
             Dim menu As New ContextMenuStrip()
             For Each info In LinksPersistInfo
                 Dim target = info.Item
-                menu.Items.Add(If(info.Caption, target.DisplayText), target.Glyph, Sub() target.OnClick(Nothing))
+                menu.Items.Add(If(info.Caption, target.DisplayText), target.Glyph, Sub() target.OnClick())
             Next
             menu.Show(c, New Point(0, c.Height))
         End Sub
@@ -235,7 +235,7 @@ Namespace DevExpress.XtraBars
             If Not pushing Then EditValue = value
         End Sub
 
-        Protected Overrides Function MakeControl(link As BarItemLink) As Control
+        Protected Overrides Function MakeControl() As Control
             Dim c = Edit.CreateEditor(Me)
             c.Width = If(Width > 0, Width, 100)
             pushing = True

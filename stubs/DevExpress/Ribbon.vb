@@ -201,7 +201,7 @@ Namespace DevExpress.XtraBars.Ribbon
                     row = 0
                     columnWidth = 0
                 End If
-                Dim c = link.Item.Show(link, tips)
+                Dim c = link.Item.Show(tips)
                 box.Controls.Add(c)
                 Dim w = If(TypeOf c Is TextBoxBase OrElse TypeOf c Is ComboBox, c.Width, TextRenderer.MeasureText(c.Text, c.Font).Width + If(large, 16, 36))
                 c.AutoSize = False
