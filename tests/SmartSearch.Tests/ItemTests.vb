@@ -117,8 +117,13 @@ Public Class ItemTests
         Dim field = Descendants(form).OfType(Of TextEdit)().First()
         Dim shown As String() = Nothing
         form.BeginInvoke(Sub() ' runs once the right-click's menu is open
-                             shown = field.ContextMenuStrip.Items.Cast(Of ToolStripItem)().Where(Function(i) field.ContextMenuStrip.Visible).Select(Function(i) i.Text).ToArray()
-                             If field.ContextMenuStrip.Visible Then field.ContextMenuStrip.Close() Else CallPrivate(GetType(Control).GetField("context_menu", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(field), "Hide") ' Mono's own menu
+                             If field.ContextMenuStrip.Visible Then
+                                 shown = field.ContextMenuStrip.Items.Cast(Of ToolStripItem)().Select(Function(i) i.Text).ToArray()
+                                 field.ContextMenuStrip.Close()
+                             Else ' Mono's own menu opened
+                                 shown = {}
+                                 CallPrivate(GetType(Control).GetField("context_menu", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(field), "Hide")
+                             End If
                          End Sub)
         For Each msg In {&H204, &H205} ' a right-click as the field receives it: button down, button up
             CallPrivate(field, "WndProc", Message.Create(field.Handle, msg, New IntPtr(2), New IntPtr(5 << 16 Or 5)))
