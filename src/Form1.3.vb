@@ -38,6 +38,7 @@ Partial Public Class Form1
         strTemp = Nothing
         SearchKindOfFirm = Nothing
         SearchName = Nothing
+        strName = Nothing
         SearchCommerTitle = Nothing
         searchStreet = Nothing
         SearchNumber = Nothing
@@ -260,7 +261,8 @@ Partial Public Class Form1
             EdRow.Height = FEATURE_DISABLE_NAVIGATION_SOUNDS
             EdRow.Properties.Caption = "Περιγραφή Μορφής μη Φ.Π."
             EdRow.Properties.ImageIndex = 1
-            ' strName is set only here, and the check below depends on it.
+            ' strName is reset with the Search* fields and set only here, and the check below
+            ' depends on it.
             strName = XmlNode1.InnerText
             EdRow.Properties.Value = strName
             strTitle = EdRow.Properties.Caption
@@ -273,10 +275,11 @@ Partial Public Class Form1
         End Try
 
         ' When no legal-form description was read, the last space-separated word is cut from
-        ' SearchName. For example, "ALPHA BETA GAMMA" becomes "ALPHA BETA".
+        ' SearchName. For example, "ALPHA BETA GAMMA" becomes "ALPHA BETA"; a name of one word
+        ' stays whole.
         If Len(strName) = 0 Then
             Dim p1 As Integer = InStrRev(SearchName, " ")
-            SearchName = Strings.Left(SearchName, p1 - 1)
+            If p1 > 0 Then SearchName = Strings.Left(SearchName, p1 - 1)
         End If
 
         Try

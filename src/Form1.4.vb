@@ -46,6 +46,7 @@ Partial Public Class Form1
                 Try
                     VGridControl1.Export(ExportTarget.Text, sDlg.FileName)
                 Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Smart Search")
                 End Try
             End If
         End If
@@ -67,6 +68,7 @@ Partial Public Class Form1
                 Try
                     VGridControl1.Export(ExportTarget.Csv, sDlg.FileName)
                 Catch ex As Exception
+                    MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Smart Search")
                 End Try
             End If
         End If
@@ -104,6 +106,7 @@ Partial Public Class Form1
                     SplashScreenManager.CloseForm(False)
                 Catch ex As Exception
                     SplashScreenManager.CloseForm(False)
+                    MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Smart Search")
                 End Try
             End If
         End If
@@ -178,10 +181,10 @@ Partial Public Class Form1
         edReqAFM.Visibility = BarItemVisibility.Never
         BarStaticItemWait.Visibility = BarItemVisibility.Always
         ' Each placeholder token must match the text in the xmlfile resource exactly. Replace
-        ' substitutes every occurrence of the token.
-        strXmlDoc = Replace(strXmlDoc, "uuuuu", myCode)
-        strXmlDoc = Replace(strXmlDoc, "ppppp", myPass)
-        strXmlDoc = Replace(strXmlDoc, "AFMBY", myAfmBy)
+        ' substitutes every occurrence of the token, with the typed values escaped as XML text.
+        strXmlDoc = Replace(strXmlDoc, "uuuuu", System.Security.SecurityElement.Escape(myCode))
+        strXmlDoc = Replace(strXmlDoc, "ppppp", System.Security.SecurityElement.Escape(myPass))
+        strXmlDoc = Replace(strXmlDoc, "AFMBY", System.Security.SecurityElement.Escape(myAfmBy))
         strXmlDoc = Replace(strXmlDoc, "AFMFOR", mAFM)
         Dim request As System.Net.HttpWebRequest
         request = System.Net.WebRequest.Create(url)
@@ -196,30 +199,32 @@ Partial Public Class Form1
         ' two bytes each, so "ΑΒ" is 2 characters but 4 bytes.
         request.ContentLength = bodydata.Length
         Dim reqStream As IO.Stream = Nothing
+        Dim response As System.Net.HttpWebResponse = Nothing
+        Dim reponseDoc As New XmlDocument
         Try
-            ' Only a failure to open the request stream is handled here. It restores the request
-            ' box and hides the wait label before returning False.
+            ' A failure to send the request or to read its answer is handled here. It restores
+            ' the request box and hides the wait label before returning False.
             reqStream = request.GetRequestStream()
+            'Write
+            reqStream.Write(bodydata, 0, bodydata.Length)
+            reqStream.Close()
+            'Get Response
+            response = request.GetResponse()
+            Dim resStream As New IO.StreamReader(response.GetResponseStream)
+            Dim responseMessage As String = resStream.ReadToEnd
+            resStream.Close()
+            ' With no resolver, DTDs and external entities in the response are not fetched while
+            ' parsing.
+            reponseDoc.XmlResolver = Nothing
+            reponseDoc.LoadXml(responseMessage)
         Catch ex As Exception
+            If response IsNot Nothing Then response.Close()
             request = Nothing
             MsgBox(ex.Message, MsgBoxStyle.Exclamation, "Smart Search")
             edReqAFM.Visibility = BarItemVisibility.Always
             BarStaticItemWait.Visibility = BarItemVisibility.Never
             Return False
         End Try
-        'Write
-        reqStream.Write(bodydata, 0, bodydata.Length)
-        reqStream.Close()
-        'Get Response
-        Dim response As System.Net.HttpWebResponse = request.GetResponse()
-        Dim resStream As New IO.StreamReader(response.GetResponseStream)
-        Dim responseMessage As String = resStream.ReadToEnd
-        resStream.Close()
-        Dim reponseDoc As New XmlDocument
-        ' With no resolver, DTDs and external entities in the response are not fetched while
-        ' parsing.
-        reponseDoc.XmlResolver = Nothing
-        reponseDoc.LoadXml(responseMessage)
         FillData(reponseDoc)
         strXmlDoc = Nothing
         ' The request box and the wait label are put back to their idle state only after the grid
@@ -308,7 +313,7 @@ Partial Public Class Form1
         Replace(Replace(Replace(Replace(Replace(Replace(Replace(Replace(Replace(
         Replace(Replace(Replace(Replace(Replace(Replace(Replace(Replace(Replace(
         Replace(Replace(Replace(Replace(Replace(Replace(Replace(Replace(Replace(
-        UCase(strChar), "Ά", "Α"), "Έ", "Ε"), "Ί", "Ι"), "Ϊ", "Ι"), "Ή", "Η"), "Ύ", "Υ"), "ϋ", "Υ"), "Ό", "Ο"), "Ώ", "Ω"), "ς", "Σ"), "Α", "%CE%91"),
+        UCase(Replace(Replace(Replace(Replace(Replace(strChar, "%", "%25"), "+", "%2B"), "&", "%26"), "#", "%23"), "=", "%3D")), "Ά", "Α"), "Έ", "Ε"), "Ί", "Ι"), "Ϊ", "Ι"), "Ή", "Η"), "Ύ", "Υ"), "ϋ", "Υ"), "Ό", "Ο"), "Ώ", "Ω"), "ς", "Σ"), "Α", "%CE%91"),
         "Β", "%CE%92"), "Γ", "%CE%93"), "Δ", "%CE%94"), "Ε", "%CE%95"), "Ζ", "%CE%96"), "Η", "%CE%97"), "Θ", "%CE%98"),
         "Ι", "%CE%99"), "Κ", "%CE%9A"), "Λ", "%CE%9B"), "Μ", "%CE%9C"), "Ν", "%CE%9D"), "Ξ", "%CE%9E"), "Ο", "%CE%9F"),
         "Π", "%CE%A0"), "Ρ", "%CE%A1"), "Σ", "%CE%A3"), "Τ", "%CE%A4"), "Υ", "%CE%A5"), "Φ", "%CE%A6"), "Χ", "%CE%A7"),
@@ -459,7 +464,7 @@ Partial Public Class Form1
         If RepairUrl() = Nothing Then
             Exit Sub
         Else
-            Dim strUrl As String = ToolStripTextURL.Text
+            Dim strUrl As String = RepairUrl()
             WebBrowser1.Navigate(strUrl)
         End If
     End Sub
@@ -491,7 +496,7 @@ Partial Public Class Form1
             If RepairUrl() = Nothing Then
                 Exit Sub
             Else
-                Dim strUrl As String = ToolStripTextURL.Text
+                Dim strUrl As String = RepairUrl()
                 WebBrowser1.Navigate(strUrl)
             End If
         End If

@@ -50,8 +50,9 @@ Module mdlHelper
         End Select
 
         Dim Result As String = Nothing
-        ' The default 0 makes a missing value compare as "0", so it is written.
-        Result = Registry.GetValue(FKeyPath, FKeyName, 0).ToString
+        ' The default 0 makes a missing value compare as "0", and a missing key gives Nothing, so
+        ' either is written.
+        Result = CStr(Registry.GetValue(FKeyPath, FKeyName, 0))
 
         If Result <> RV.ToString Then
             ' From here on, errors do not throw. Each step is judged by reading Err.Number, so any
@@ -73,7 +74,7 @@ Module mdlHelper
                     RegFileExec = Process.Start(RegFile)
                     RegFileExec.WaitForExit()
                     RegFileExec.Dispose()
-                    Result = Registry.GetValue(FKeyPath, FKeyName, 0).ToString
+                    Result = CStr(Registry.GetValue(FKeyPath, FKeyName, 0))
                     If Result = RV.ToString Then
                         MsgBox("Οι ρυθμίσεις συμβατότητας αποθηκεύτηκαν με επιτυχία. Επανεκκινήστε την εφαρμογή σας.", 0 + 64)
                     End If
@@ -134,7 +135,7 @@ Module mdlHelper
     Public Function IsValidAFM(ByVal afm As String) As Boolean
         afm = Replace(afm, " ", "")
         If Len(Trim(afm)) > 9 Then Return False
-        If IsNumeric(afm) = False Then Return False
+        If IsNumeric(afm) = False OrElse afm Like "*[!0-9]*" Then Return False
 
         ' Numeric input shorter than nine digits skips this block and returns the default False.
         If Len(afm) = 9 Then
@@ -203,11 +204,10 @@ Public Class GreekMenuLocalizer
 
                 Return "Αναίρεση"
 
-            ' Ids not listed return an empty caption, not the base class text. The same holds in
-            ' the other localizers.
+            ' Ids not listed return the base class text. The same holds in the other localizers.
             Case Else
 
-                Return ""
+                Return MyBase.GetLocalizedString(id)
 
         End Select
 
@@ -247,7 +247,7 @@ Public Class GreekBarLocalizer
 
             Case Else
 
-                Return ""
+                Return MyBase.GetLocalizedString(id)
 
         End Select
 
@@ -314,7 +314,7 @@ Public Class GreekDocLocalizer
 
             Case Else
 
-                Return ""
+                Return MyBase.GetLocalizedString(id)
 
         End Select
     End Function
@@ -358,7 +358,7 @@ Friend Class GreekDockManagerLocalizer
 
             Case Else
 
-                Return ""
+                Return MyBase.GetLocalizedString(id)
 
         End Select
     End Function

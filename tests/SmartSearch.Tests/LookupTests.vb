@@ -26,6 +26,7 @@ Public Class LookupTests
     <Theory>
     <InlineData("111111114", "demo", "Σφάλμα!", "δεν ανήκει")>
     <InlineData("998000010", "nobody", "Σφάλμα!", "δεν είναι έγκυρος")>
+    <InlineData("998000010", "a<b&c", "Σφάλμα!", "δεν είναι έγκυρος")>
     Public Sub AnErrorAnswerShowsOneErrorRow(afm As String, user As String, caption As String, description As String)
         Dim form = StartMainForm()
         LookUp(form, afm, user)
@@ -54,8 +55,31 @@ Public Class LookupTests
     <InlineData("99800001A", False)>
     <InlineData("998 000 010", True)>
     <InlineData("9980000100", False)>
+    <InlineData("12345.678", False)>
     Public Sub IsValidAfmChecksTheCheckDigit(afm As String, valid As Boolean)
         Assert.Equal(valid, Global.SmartSearch.mdlHelper.IsValidAFM(afm))
+    End Sub
+
+    <Fact>
+    Public Sub AnHttpErrorFromTheServiceIsShownAndTheRequestBoxComesBack()
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        Dim url = "http://127.0.0.1:" & CType(probe.LocalEndpoint, Net.IPEndPoint).Port & "/"
+        probe.Stop()
+        Dim failing As New Net.HttpListener()
+        failing.Prefixes.Add(url)
+        failing.Start()
+        failing.BeginGetContext(Sub(r)
+                                    Dim answer = failing.EndGetContext(r).Response
+                                    answer.StatusCode = 500
+                                    answer.Close()
+                                End Sub, Nothing)
+        Dim form = StartMainForm()
+        Assert.Contains("(500)", Assert.Single(LookUp(form, "998000010", url:=url)))
+        Assert.Equal(0, form.VGridControl1.Rows.Count)
+        Assert.Equal(DevExpress.XtraBars.BarItemVisibility.Always, form.edReqAFM.Visibility)
+        form.Close()
+        failing.Close()
     End Sub
 
     ' A registry answer as FillData reads it; a field given as Nothing is left out.
@@ -90,11 +114,12 @@ Public Class LookupTests
     End Sub
 
     <Theory>
-    <InlineData("ΑΕ", "ΑΛΦΑ ΒΗΤΑ ΓΑΜΜΑ")>
-    <InlineData("", "ΑΛΦΑ ΒΗΤΑ")>
-    Public Sub WithoutALegalFormTheSearchNameLosesItsLastWord(legal As String, searchName As String)
+    <InlineData("ΑΛΦΑ ΒΗΤΑ ΓΑΜΜΑ", "ΑΕ", "ΑΛΦΑ ΒΗΤΑ ΓΑΜΜΑ")>
+    <InlineData("ΑΛΦΑ ΒΗΤΑ ΓΑΜΜΑ", "", "ΑΛΦΑ ΒΗΤΑ")>
+    <InlineData("ΑΛΦΑ", "", "ΑΛΦΑ")>
+    Public Sub WithoutALegalFormTheSearchNameLosesItsLastWord(name As String, legal As String, searchName As String)
         Dim form = StartMainForm()
-        CallPrivate(form, "FillData", Answer(legal:=legal))
+        CallPrivate(form, "FillData", Answer(name:=name, legal:=legal))
         Assert.Equal(searchName, PrivateField(form, "SearchName"))
         form.Close()
     End Sub

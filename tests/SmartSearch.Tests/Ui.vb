@@ -60,9 +60,11 @@ Friend Module Ui
         Return messages
     End Function
 
-    ' A lookup as the user makes it: the credentials, a tax number, "Αναζήτηση"; gives the messages shown.
-    Friend Function LookUp(form As Global.SmartSearch.Form1, afm As String, Optional user As String = "demo") As List(Of String)
+    ' A lookup as the user makes it: the credentials, a tax number, "Αναζήτηση"; gives the messages
+    ' shown. The registry is the stand-in unless a url is given.
+    Friend Function LookUp(form As Global.SmartSearch.Form1, afm As String, Optional user As String = "demo", Optional url As String = Nothing) As List(Of String)
         StandIn.Use()
+        If url IsNot Nothing Then Global.SmartSearch.My.MySettings.Default("RgWsPublicUrl") = url
         form.edMyCode.EditValue = user
         form.edMyPass.EditValue = "demo123"
         form.edMyAFM.EditValue = "094770184"
