@@ -62,10 +62,7 @@ Public Class LookupTests
 
     <Fact>
     Public Sub AnHttpErrorFromTheServiceIsShownAndTheRequestBoxComesBack()
-        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
-        probe.Start()
-        Dim url = "http://127.0.0.1:" & CType(probe.LocalEndpoint, Net.IPEndPoint).Port & "/"
-        probe.Stop()
+        Dim url = "http://127.0.0.1:" & StandIn.FreePort() & "/"
         Dim failing As New Net.HttpListener()
         failing.Prefixes.Add(url)
         failing.Start()

@@ -107,11 +107,16 @@ Friend Module StandIn
         End Get
     End Property
 
-    Private Sub Start()
+    ' A port on this machine that nothing listens on.
+    Friend Function FreePort() As Integer
         Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
         probe.Start()
-        _port = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+        FreePort = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
         probe.Stop()
+    End Function
+
+    Private Sub Start()
+        _port = FreePort()
         Dim exe = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../stubs/RgWsPublic/bin/Release/net48/RgWsPublic.exe"))
         server = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("mono", """" & exe & """ " & _port) With {.UseShellExecute = False, .RedirectStandardOutput = True})
         AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() server.Kill()
