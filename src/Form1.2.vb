@@ -75,9 +75,9 @@ Partial Public Class Form1
         ResumeLayout()
 
         Try
-            ' Flag 2 applies the setting to this process only. A failure is ignored so startup
-            ' continues.
-            CoInternetSetFeatureEnabled(FEATURE_DISABLE_NAVIGATION_SOUNDS, 2, True)
+            ' SET_FEATURE_ON_PROCESS applies the setting to this process only. A failure is ignored
+            ' so startup continues.
+            CoInternetSetFeatureEnabled(FEATURE_DISABLE_NAVIGATION_SOUNDS, SET_FEATURE_ON_PROCESS, True)
         Catch ex As Exception
 
         End Try
@@ -161,7 +161,7 @@ Partial Public Class Form1
 
         Try
             ' This turns the navigation-sound setting back off for the process before exit.
-            CoInternetSetFeatureEnabled(FEATURE_DISABLE_NAVIGATION_SOUNDS, 2, False)
+            CoInternetSetFeatureEnabled(FEATURE_DISABLE_NAVIGATION_SOUNDS, SET_FEATURE_ON_PROCESS, False)
         Catch ex As Exception
 
         End Try

@@ -29,7 +29,7 @@ Partial Public Class Form1
         Dim XmlNodee As XmlNode = Nothing
         Dim rowMain As New CategoryRow()
         Dim MainActivityIndex As Integer = -1
-        rowMain.Height = FEATURE_DISABLE_NAVIGATION_SOUNDS
+        rowMain.Height = 21
 
         ' The grid and every Search* field are reset first. Each field below is read in its
         ' own Try, and a missing tag skips only that field, so nothing from the previous
@@ -54,7 +54,7 @@ Partial Public Class Form1
 
         rowMain.Properties.Caption = "Στοιχεία Επιτηδευματία"
         rowMain.Properties.ImageIndex = 0
-        strTemp &= rowMain.Properties.Caption & vbTab & Chr(13) + Chr(10)
+        strTemp &= rowMain.Properties.Caption & vbTab & vbCrLf
         ' Only the HTML header carries the retrieval date. The text copy gets the caption
         ' alone.
         strHtml &= "<tr><td style=""text-align: center;background-color:#808080;color:white"" colspan=""2"">" & rowMain.Properties.Caption & " - Ημερομηνία ανάκτησης: " & Date.Now.ToShortDateString & "</td></tr>"
@@ -69,7 +69,7 @@ Partial Public Class Form1
             If Trim(XmlNode1.InnerText) <> Nothing Then
                 XmlNode1 = xmlDoc.GetElementsByTagName("m:errorDescr")(0)
                 EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
-                EdRow.Height = FEATURE_DISABLE_NAVIGATION_SOUNDS
+                EdRow.Height = 21
                 EdRow.Properties.Caption = "Σφάλμα!"
                 EdRow.Properties.Value = XmlNode1.InnerText
                 EdRow.Properties.ImageIndex = 4
@@ -83,7 +83,7 @@ Partial Public Class Form1
 
         Catch ex As Exception
             EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
-            EdRow.Height = FEATURE_DISABLE_NAVIGATION_SOUNDS
+            EdRow.Height = 21
             EdRow.Properties.Caption = "Σφάλμα!"
             EdRow.Properties.Value = ex.Message
             EdRow.Properties.ImageIndex = 4
@@ -99,7 +99,7 @@ Partial Public Class Form1
         Try
             XmlNode1 = xmlDoc.GetElementsByTagName("m:afm")(0)
             EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
-            EdRow.Height = FEATURE_DISABLE_NAVIGATION_SOUNDS
+            EdRow.Height = 21
             EdRow.Properties.Caption = "Α.Φ.Μ"
             strTitle = EdRow.Properties.Caption
             EdRow.Properties.ImageIndex = 1
@@ -108,7 +108,7 @@ Partial Public Class Form1
             strValue = TryCast(EdRow.Properties.Value, String)
             'make HTML
             strHtml &= "<tr><td style=""width: 200px;"">" + strTitle & "</td><td>'" & WebUtility.HtmlEncode(strValue) & "</td></tr>"
-            strTemp &= EdRow.Properties.Caption & ":" & vbTab & strValue & Chr(13) + Chr(10)
+            strTemp &= EdRow.Properties.Caption & ":" & vbTab & strValue & vbCrLf
             rowMain.ChildRows.Add(EdRow)
         Catch ex As Exception
         End Try
@@ -116,7 +116,7 @@ Partial Public Class Form1
         Try
             XmlNode1 = xmlDoc.GetElementsByTagName("m:onomasia")(0)
             EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
-            EdRow.Height = FEATURE_DISABLE_NAVIGATION_SOUNDS
+            EdRow.Height = 21
             EdRow.Properties.Caption = "Επωνυμία"
             EdRow.Properties.ImageIndex = 1
             strValue = XmlNode1.InnerText
@@ -130,7 +130,7 @@ Partial Public Class Form1
             ' SearchName takes the cleaned name, and the check after the legal-form block may
             ' shorten it.
             SearchName = strValue
-            strTemp &= EdRow.Properties.Caption & ":" & vbTab & strValue & Chr(13) + Chr(10)
+            strTemp &= EdRow.Properties.Caption & ":" & vbTab & strValue & vbCrLf
             rowMain.ChildRows.Add(EdRow)
         Catch ex As Exception
         End Try
@@ -138,7 +138,7 @@ Partial Public Class Form1
         Try
             XmlNode1 = xmlDoc.GetElementsByTagName("m:firmFlagDescr")(0)
             EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
-            EdRow.Height = FEATURE_DISABLE_NAVIGATION_SOUNDS
+            EdRow.Height = 21
             EdRow.Properties.Caption = "Ιδιότητα Προσώπου"
             EdRow.Properties.ImageIndex = 1
             EdRow.Properties.Value = XmlNode1.InnerText
@@ -146,7 +146,7 @@ Partial Public Class Form1
             strValue = TryCast(EdRow.Properties.Value, String)
             'make HTML
             strHtml &= "<tr><td>" + strTitle & "</td><td>" & WebUtility.HtmlEncode(strValue) & "</td></tr>"
-            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & Chr(13) + Chr(10)
+            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
             rowMain.ChildRows.Add(EdRow)
         Catch ex As Exception
         End Try
@@ -154,7 +154,7 @@ Partial Public Class Form1
         Try
             XmlNode1 = xmlDoc.GetElementsByTagName("m:deactivationFlag")(0)
             EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
-            EdRow.Height = FEATURE_DISABLE_NAVIGATION_SOUNDS
+            EdRow.Height = 21
             EdRow.Properties.Caption = "Ενεργός"
             EdRow.Properties.ImageIndex = 1
             EdRow.Properties.Value = XmlNode1.InnerText
@@ -162,7 +162,7 @@ Partial Public Class Form1
             strValue = TryCast(EdRow.Properties.Value, String)
             'make HTML
             strHtml &= "<tr><td>" + strTitle & "</td><td>" & WebUtility.HtmlEncode(strValue) & "</td></tr>"
-            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & Chr(13) + Chr(10)
+            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
             rowMain.ChildRows.Add(EdRow)
         Catch ex As Exception
         End Try
@@ -184,7 +184,7 @@ Partial Public Class Form1
                 RndDay = Mid(DtTemp, 9, 2)
             End If
             EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
-            EdRow.Height = FEATURE_DISABLE_NAVIGATION_SOUNDS
+            EdRow.Height = 21
             EdRow.Properties.Caption = "Ημ/νία Έναρξης"
             EdRow.Properties.ImageIndex = 1
             If Trim(DtTemp) <> Nothing Then
@@ -195,7 +195,7 @@ Partial Public Class Form1
                 strValue = TryCast(EdRow.Properties.Value, String)
                 'make HTML
                 strHtml &= "<tr><td>" + strTitle & "</td><td>" & strValue & "</td></tr>"
-                strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & Chr(13) + Chr(10)
+                strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
 
             End If
             ' The registration-date row goes into the grid even when the date is blank. In
@@ -218,7 +218,7 @@ Partial Public Class Form1
                 RndDay = Mid(DtTemp, 9, 2)
             End If
             EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
-            EdRow.Height = FEATURE_DISABLE_NAVIGATION_SOUNDS
+            EdRow.Height = 21
             EdRow.Properties.Caption = "Ημ/νία Διακοπής"
             EdRow.Properties.ImageIndex = 1
             ' Unlike the registration date, the stop-date row is always written to the HTML
@@ -232,7 +232,7 @@ Partial Public Class Form1
             strValue = TryCast(EdRow.Properties.Value, String)
             'make HTML
             strHtml &= "<tr><td>" + strTitle & "</td><td>" & strValue & "</td></tr>"
-            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & Chr(13) + Chr(10)
+            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
             rowMain.ChildRows.Add(EdRow)
         Catch ex As Exception
         End Try
@@ -240,7 +240,7 @@ Partial Public Class Form1
         Try
             XmlNode1 = xmlDoc.GetElementsByTagName("m:commerTitle")(0)
             EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
-            EdRow.Height = FEATURE_DISABLE_NAVIGATION_SOUNDS
+            EdRow.Height = 21
             EdRow.Properties.Caption = "Τίτλος Επιχείρησης"
             EdRow.Properties.ImageIndex = 1
             EdRow.Properties.Value = XmlNode1.InnerText
@@ -250,7 +250,7 @@ Partial Public Class Form1
             strHtml &= "<tr><td>" + strTitle & "</td><td>" & WebUtility.HtmlEncode(strValue) & "</td></tr>"
             ' SearchCommerTitle takes the grid value itself, which is the raw InnerText.
             SearchCommerTitle = EdRow.Properties.Value
-            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & Chr(13) + Chr(10)
+            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
             rowMain.ChildRows.Add(EdRow)
         Catch ex As Exception
         End Try
@@ -258,7 +258,7 @@ Partial Public Class Form1
         Try
             XmlNode1 = xmlDoc.GetElementsByTagName("m:legalStatusDescr")(0)
             EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
-            EdRow.Height = FEATURE_DISABLE_NAVIGATION_SOUNDS
+            EdRow.Height = 21
             EdRow.Properties.Caption = "Περιγραφή Μορφής μη Φ.Π."
             EdRow.Properties.ImageIndex = 1
             ' strName is reset with the Search* fields and set only here, and the check below
@@ -269,7 +269,7 @@ Partial Public Class Form1
             strValue = TryCast(EdRow.Properties.Value, String)
             'make HTML
             strHtml &= "<tr><td>" + strTitle & "</td><td>" & WebUtility.HtmlEncode(strValue) & "</td></tr>"
-            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & Chr(13) + Chr(10)
+            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
             rowMain.ChildRows.Add(EdRow)
         Catch ex As Exception
         End Try
@@ -285,7 +285,7 @@ Partial Public Class Form1
         Try
             XmlNode1 = xmlDoc.GetElementsByTagName("m:doyDescr")(0)
             EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
-            EdRow.Height = FEATURE_DISABLE_NAVIGATION_SOUNDS
+            EdRow.Height = 21
             EdRow.Properties.Caption = "ΔΟΥ"
             EdRow.Properties.ImageIndex = 1
             EdRow.Properties.Value = XmlNode1.InnerText
@@ -293,7 +293,7 @@ Partial Public Class Form1
             strValue = TryCast(EdRow.Properties.Value, String)
             'make HTML
             strHtml &= "<tr><td>" + strTitle & "</td><td>" & WebUtility.HtmlEncode(strValue) & "</td></tr>"
-            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & Chr(13) + Chr(10)
+            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
             rowMain.ChildRows.Add(EdRow)
         Catch ex As Exception
         End Try
@@ -301,7 +301,7 @@ Partial Public Class Form1
         Try
             XmlNode1 = xmlDoc.GetElementsByTagName("m:INiFlagDescr")(0)
             EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
-            EdRow.Height = FEATURE_DISABLE_NAVIGATION_SOUNDS
+            EdRow.Height = 21
             EdRow.Properties.Caption = "ΦΠ/ΜΗ ΦΠ"
             EdRow.Properties.ImageIndex = 1
             EdRow.Properties.Value = XmlNode1.InnerText
@@ -309,7 +309,7 @@ Partial Public Class Form1
             strValue = TryCast(EdRow.Properties.Value, String)
             'make HTML
             strHtml &= "<tr><td>" + strTitle & "</td><td>" & WebUtility.HtmlEncode(strValue) & "</td></tr>"
-            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & Chr(13) + Chr(10)
+            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
             rowMain.ChildRows.Add(EdRow)
         Catch ex As Exception
         End Try
@@ -317,19 +317,19 @@ Partial Public Class Form1
         ' The address category is built here but is attached to rowMain only after all four
         ' address fields, so it appears below the business details.
         Dim InsideTableNode As CategoryRow = New CategoryRow()
-        InsideTableNode.Height = FEATURE_DISABLE_NAVIGATION_SOUNDS
+        InsideTableNode.Height = 21
         InsideTableNode.Properties.Caption = "Διεύθυνση Επιχείρησης"
         InsideTableNode.Properties.ImageIndex = 2
         strTitle = InsideTableNode.Properties.Caption
         strValue = TryCast(InsideTableNode.Properties.Value, String)
         'make HTML
         strHtml &= "<tr><td style=""background-color:#F0F0F0;"">" + strTitle & "</td><td style=""background-color:#F0F0F0;"">" & strValue & "</td></tr>"
-        strTemp &= InsideTableNode.Properties.Caption & vbTab & Chr(13) + Chr(10)
+        strTemp &= InsideTableNode.Properties.Caption & vbTab & vbCrLf
 
         Try
             XmlNode1 = xmlDoc.GetElementsByTagName("m:postalAddress")(0)
             EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
-            EdRow.Height = FEATURE_DISABLE_NAVIGATION_SOUNDS
+            EdRow.Height = 21
             EdRow.Properties.Caption = "Οδός"
             EdRow.Properties.ImageIndex = 1
             EdRow.Properties.Value = XmlNode1.InnerText
@@ -341,7 +341,7 @@ Partial Public Class Form1
             ' when their tag is present. Otherwise they stay Nothing from the reset at the
             ' top.
             searchStreet = EdRow.Properties.Value
-            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & Chr(13) + Chr(10)
+            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
             InsideTableNode.ChildRows.Add(EdRow)
         Catch ex As Exception
         End Try
@@ -349,7 +349,7 @@ Partial Public Class Form1
         Try
             XmlNode1 = xmlDoc.GetElementsByTagName("m:postalAddressNo")(0)
             EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
-            EdRow.Height = FEATURE_DISABLE_NAVIGATION_SOUNDS
+            EdRow.Height = 21
             EdRow.Properties.Caption = "Αριθμός"
             EdRow.Properties.ImageIndex = 1
             EdRow.Properties.Value = XmlNode1.InnerText
@@ -358,7 +358,7 @@ Partial Public Class Form1
             'make HTML
             strHtml &= "<tr><td>" + strTitle & "</td><td>" & WebUtility.HtmlEncode(strValue) & "</td></tr>"
             SearchNumber = EdRow.Properties.Value
-            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & Chr(13) + Chr(10)
+            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
             InsideTableNode.ChildRows.Add(EdRow)
         Catch ex As Exception
         End Try
@@ -366,7 +366,7 @@ Partial Public Class Form1
         Try
             XmlNode1 = xmlDoc.GetElementsByTagName("m:postalAreaDescription")(0)
             EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
-            EdRow.Height = FEATURE_DISABLE_NAVIGATION_SOUNDS
+            EdRow.Height = 21
             EdRow.Properties.Caption = "Περιοχή"
             EdRow.Properties.ImageIndex = 1
             EdRow.Properties.Value = XmlNode1.InnerText
@@ -375,7 +375,7 @@ Partial Public Class Form1
             'make HTML
             strHtml &= "<tr><td>" + strTitle & "</td><td>" & WebUtility.HtmlEncode(strValue) & "</td></tr>"
             SearchArea = EdRow.Properties.Value
-            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & Chr(13) + Chr(10)
+            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
             InsideTableNode.ChildRows.Add(EdRow)
         Catch ex As Exception
         End Try
@@ -383,7 +383,7 @@ Partial Public Class Form1
         Try
             XmlNode1 = xmlDoc.GetElementsByTagName("m:postalZipCode")(0)
             EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
-            EdRow.Height = FEATURE_DISABLE_NAVIGATION_SOUNDS
+            EdRow.Height = 21
             EdRow.Properties.Caption = "Ταχ. Κωδικός"
             EdRow.Properties.ImageIndex = 1
             EdRow.Properties.Value = XmlNode1.InnerText
@@ -392,12 +392,12 @@ Partial Public Class Form1
             'make HTML
             strHtml &= "<tr><td>" + strTitle & "</td><td>" & WebUtility.HtmlEncode(strValue) & "</td></tr>"
             SearchPostalCode = EdRow.Properties.Value
-            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & Chr(13) + Chr(10)
+            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
             InsideTableNode.ChildRows.Add(EdRow)
 
             ' The blank white spacer row is inside the postcode Try, so it appears only when
             ' m:postalZipCode was read.
-            InsideTableNode.Height = FEATURE_DISABLE_NAVIGATION_SOUNDS
+            InsideTableNode.Height = 21
             EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
             EdRow.Appearance.BackColor = Color.White
             EdRow.Appearance.BorderColor = Color.White
@@ -409,7 +409,7 @@ Partial Public Class Form1
 
         ' ΔΡΑΣΤΗΡΙΟΤΗΤΕΣ
         Dim rowActivity As CategoryRow = New CategoryRow()
-        rowActivity.Height = FEATURE_DISABLE_NAVIGATION_SOUNDS
+        rowActivity.Height = 21
         rowActivity.Properties.Caption = "Δραστηριότητες"
         rowActivity.Properties.ImageIndex = 3
         ' The activities category starts collapsed. expRow keeps a reference to it.
@@ -418,7 +418,7 @@ Partial Public Class Form1
 
         'make HTML
         strHtml &= "<tr><td style=""text-align: center;background-color:#808080;color:white"" colspan=""2"">" & "Δραστηριότητες" & "</td></tr>"
-        strTemp &= rowActivity.Properties.Caption & vbTab & " " & Chr(13) + Chr(10)
+        strTemp &= rowActivity.Properties.Caption & vbTab & " " & vbCrLf
 
 
         ' With no activity elements the list is empty. Both loops below then run zero times,
@@ -443,14 +443,14 @@ Partial Public Class Form1
                     XmlNode1 = XmlNodee.ChildNodes.Item(j)
                     If XmlNode1.Name = "m:firmActKind" AndAlso XmlNode1.InnerText = "1" Then ' κύριες δραστηριότητες
                         XmlNodeKatΔραστηριότητα = New CategoryRow()
-                        XmlNodeKatΔραστηριότητα.Height = FEATURE_DISABLE_NAVIGATION_SOUNDS
+                        XmlNodeKatΔραστηριότητα.Height = 21
                         XmlNodeKatΔραστηριότητα.Properties.Caption = "Κύρια Δραστηριότητα"
                         XmlNodeKatΔραστηριότητα.Properties.ImageIndex = 3
                         strTitle = XmlNodeKatΔραστηριότητα.Properties.Caption
                         strValue = TryCast(XmlNodeKatΔραστηριότητα.Properties.Value, String)
                         'make HTML
                         strHtml &= "<tr><td style=""background-color:#F0F0F0;"">" + strTitle & "</td><td style=""background-color:#F0F0F0;"">" & strValue & "</td></tr>"
-                        strTemp &= XmlNodeKatΔραστηριότητα.Properties.Caption & vbTab & " " & Chr(13) + Chr(10)
+                        strTemp &= XmlNodeKatΔραστηριότητα.Properties.Caption & vbTab & " " & vbCrLf
                         Dim k As Integer
                         ' The inner scan rereads all child nodes from the start. Description,
                         ' kind and code are therefore added in the order they appear in the
@@ -460,7 +460,7 @@ Partial Public Class Form1
                             XmlNode1 = XmlNodee.ChildNodes.Item(k)
                             If XmlNode1.Name = "m:firmActDescr" Then
                                 EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
-                                EdRow.Height = FEATURE_DISABLE_NAVIGATION_SOUNDS
+                                EdRow.Height = 21
                                 EdRow.Properties.ImageIndex = 1
                                 EdRow.Properties.Caption = "Περιγραφή"
                                 EdRow.Properties.Value = XmlNode1.InnerText
@@ -471,13 +471,13 @@ Partial Public Class Form1
                                 ' SearchKindOfFirm comes only from the main activity's
                                 ' description. With no main activity it stays Nothing.
                                 SearchKindOfFirm = EdRow.Properties.Value
-                                strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & Chr(13) + Chr(10)
+                                strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
 
                                 XmlNodeKatΔραστηριότητα.ChildRows.Add(EdRow)
                             ElseIf XmlNode1.Name = "m:firmActKindDescr" Then
                                 XmlNode1 = XmlNodee.ChildNodes.Item(k)
                                 EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
-                                EdRow.Height = FEATURE_DISABLE_NAVIGATION_SOUNDS
+                                EdRow.Height = 21
                                 EdRow.Properties.ImageIndex = 1
                                 EdRow.Properties.Caption = "Είδος Δραστηριότητας"
                                 EdRow.Properties.Value = XmlNode1.InnerText
@@ -485,13 +485,13 @@ Partial Public Class Form1
                                 strValue = TryCast(EdRow.Properties.Value, String)
                                 'make HTML
                                 strHtml &= "<tr><td>" + strTitle & "</td><td>" & WebUtility.HtmlEncode(strValue) & "</td></tr>"
-                                strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & Chr(13) + Chr(10)
+                                strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
 
                                 XmlNodeKatΔραστηριότητα.ChildRows.Add(EdRow)
                             ElseIf XmlNode1.Name = "m:firmActCode" Then
                                 XmlNode1 = XmlNodee.ChildNodes.Item(k)
                                 EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
-                                EdRow.Height = FEATURE_DISABLE_NAVIGATION_SOUNDS
+                                EdRow.Height = 21
                                 EdRow.Properties.ImageIndex = 1
                                 EdRow.Properties.Caption = "Κωδικός Δραστηριότητας"
                                 EdRow.Properties.Value = XmlNode1.InnerText
@@ -499,7 +499,7 @@ Partial Public Class Form1
                                 strValue = TryCast(EdRow.Properties.Value, String)
                                 'make HTML
                                 strHtml &= "<tr><td>" + strTitle & "</td><td>" & WebUtility.HtmlEncode(strValue) & "</td></tr>"
-                                strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & Chr(13) + Chr(10)
+                                strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
                                 XmlNodeKatΔραστηριότητα.ChildRows.Add(EdRow)
                             End If
                         Next
@@ -529,14 +529,14 @@ Partial Public Class Form1
                     Ar1 = Ar1 + 1
                     XmlNodee = Activities.Item(i)
                     XmlNodeDevTemp = New CategoryRow()
-                    XmlNodeDevTemp.Height = FEATURE_DISABLE_NAVIGATION_SOUNDS
+                    XmlNodeDevTemp.Height = 21
                     XmlNodeDevTemp.Properties.Caption = "Δραστηριότητα #" & Ar1
                     XmlNodeDevTemp.Properties.ImageIndex = 3
                     strTitle = XmlNodeDevTemp.Properties.Caption
                     strValue = TryCast(XmlNodeDevTemp.Properties.Value, String)
                     'make HTML
                     strHtml &= "<tr><td style=""background-color:#F0F0F0;"">" + strTitle & "</td><td style=""background-color:#F0F0F0;"">" & strValue & "</td></tr>"
-                    strTemp &= XmlNodeDevTemp.Properties.Caption & vbTab & " " & Chr(13) + Chr(10)
+                    strTemp &= XmlNodeDevTemp.Properties.Caption & vbTab & " " & vbCrLf
                     ' This uses the same field mapping as the main activity, but it does not
                     ' set SearchKindOfFirm.
                     For k As Integer = 0 To XmlNodee.ChildNodes.Count - 1
@@ -544,7 +544,7 @@ Partial Public Class Form1
                         XmlNode1 = XmlNodee.ChildNodes.Item(k)
                         If XmlNode1.Name = "m:firmActDescr" Then
                             EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
-                            EdRow.Height = FEATURE_DISABLE_NAVIGATION_SOUNDS
+                            EdRow.Height = 21
                             EdRow.Properties.ImageIndex = 1
                             EdRow.Properties.Caption = "Περιγραφή"
                             EdRow.Properties.Value = XmlNode1.InnerText
@@ -552,13 +552,13 @@ Partial Public Class Form1
                             strValue = TryCast(EdRow.Properties.Value, String)
                             'make HTML
                             strHtml &= "<tr><td>" + strTitle & "</td><td>" & WebUtility.HtmlEncode(strValue) & "</td></tr>"
-                            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & Chr(13) + Chr(10)
+                            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
                             XmlNodeDevTemp.ChildRows.Add(EdRow)
 
                         ElseIf XmlNode1.Name = "m:firmActKindDescr" Then
                             XmlNode1 = XmlNodee.ChildNodes.Item(k)
                             EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
-                            EdRow.Height = FEATURE_DISABLE_NAVIGATION_SOUNDS
+                            EdRow.Height = 21
                             EdRow.Properties.ImageIndex = 1
                             EdRow.Properties.Caption = "Είδος Δραστηριότητας"
                             EdRow.Properties.Value = XmlNode1.InnerText
@@ -566,13 +566,13 @@ Partial Public Class Form1
                             strValue = TryCast(EdRow.Properties.Value, String)
                             'make HTML
                             strHtml &= "<tr><td>" + strTitle & "</td><td>" & WebUtility.HtmlEncode(strValue) & "</td></tr>"
-                            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & Chr(13) + Chr(10)
+                            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
                             XmlNodeDevTemp.ChildRows.Add(EdRow)
 
                         ElseIf XmlNode1.Name = "m:firmActCode" Then
                             XmlNode1 = XmlNodee.ChildNodes.Item(k)
                             EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
-                            EdRow.Height = FEATURE_DISABLE_NAVIGATION_SOUNDS
+                            EdRow.Height = 21
                             EdRow.Properties.ImageIndex = 1
                             EdRow.Properties.Caption = "Κωδικός Δραστηριότητας"
                             EdRow.Properties.Value = XmlNode1.InnerText
@@ -580,7 +580,7 @@ Partial Public Class Form1
                             strValue = TryCast(EdRow.Properties.Value, String)
                             'make HTML
                             strHtml &= "<tr><td>" + strTitle & "</td><td>" & WebUtility.HtmlEncode(strValue) & "</td></tr>"
-                            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & Chr(13) + Chr(10)
+                            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
                             XmlNodeDevTemp.ChildRows.Add(EdRow)
 
                         End If

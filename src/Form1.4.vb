@@ -373,9 +373,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub RepositoryItemReqAFM_KeyDown(sender As Object, e As KeyEventArgs) Handles RepositoryItemReqAFM.KeyDown
-        ' KeyData includes modifier keys, so only a bare Enter matches. Keys.Return is also the
-        ' value 13.
-        If ((e.KeyData = Keys.Return) Or (e.KeyData = 13)) Then
+        ' KeyData includes modifier keys, so only a bare Enter matches.
+        If e.KeyData = Keys.Return Then
             e.Handled = True
             fAFM = TryCast(sender, DevExpress.XtraEditors.TextEdit).Text
             Timer1.Enabled = True
@@ -488,7 +487,7 @@ Partial Public Class Form1
     End Function
     ' --------------------------------------------------
     Private Sub ToolStripTextURL_KeyDown(sender As Object, e As KeyEventArgs) Handles ToolStripTextURL.KeyDown
-        If ((e.KeyData = Keys.Return) Or (e.KeyData = 13)) Then
+        If e.KeyData = Keys.Return Then
             ' SuppressKeyPress stops the Enter key from reaching the text box after it has been
             ' handled here.
             e.SuppressKeyPress = True

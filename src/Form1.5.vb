@@ -19,7 +19,7 @@ Partial Public Class Form1
     Private Sub RepositoryItemTextMaps_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles RepositoryItemTextMaps.KeyDown
 
         ' KeyData includes modifiers, so Shift+Enter or Ctrl+Enter don't start a search.
-        If e.KeyData = WinForms.Keys.Enter Or e.KeyData = WinForms.Keys.Return Then
+        If e.KeyData = WinForms.Keys.Enter Then
             Dim queryParameters As String = Nothing
             queryParameters = (TryCast(sender, DevExpress.XtraEditors.TextEdit)).Text
             queryParameters = EncodeURL(queryParameters)
@@ -31,7 +31,7 @@ Partial Public Class Form1
 
     Private Sub RepositoryItemTextNormal_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles RepositoryItemTextNormal.KeyDown
 
-        If e.KeyData = WinForms.Keys.Enter Or e.KeyData = WinForms.Keys.Return Then
+        If e.KeyData = WinForms.Keys.Enter Then
             Dim queryParameters As String = Nothing
             queryParameters = (TryCast(sender, DevExpress.XtraEditors.TextEdit)).Text
             queryParameters = EncodeURL(queryParameters)
@@ -43,7 +43,7 @@ Partial Public Class Form1
 
     Private Sub RepositoryItemTextYouTube_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles RepositoryItemTextYouTube.KeyDown
 
-        If e.KeyData = WinForms.Keys.Enter Or e.KeyData = WinForms.Keys.Return Then
+        If e.KeyData = WinForms.Keys.Enter Then
             Dim queryParameters As String = Nothing
             queryParameters = (TryCast(sender, DevExpress.XtraEditors.TextEdit)).Text
             queryParameters = EncodeURL(queryParameters)

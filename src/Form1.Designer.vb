@@ -1610,7 +1610,7 @@ Partial Public Class Form1
         Me.ToolStripTextURL.AcceptsReturn = True
         Me.ToolStripTextURL.AutoSize = False
         Me.ToolStripTextURL.Name = "ToolStripTextURL"
-        Me.ToolStripTextURL.Size = New System.Drawing.Size(100, FEATURE_DISABLE_NAVIGATION_SOUNDS)
+        Me.ToolStripTextURL.Size = New System.Drawing.Size(100, 21)
         '
         'cmdOpenBrowserProc
         '

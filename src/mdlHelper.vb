@@ -66,7 +66,7 @@ Module mdlHelper
                     MsgBox("Για να αποθηκευτεί η ρύθμιση συμβατότητας του περιηγητή απαιτείται ενέργεια από το χρήστη." _
                            & vbLf & vbLf & "Στο Παράθυρο διαλόγου του Επεξεργαστή Μητρώου που θα ακολουθήσει :" & vbLf & vbLf _
                            & "•  Πατήστε ""Ναι"" για να αποθηκεύσετε τη ρύθμιση." & vbLf _
-                           & "•  Πατήστε ""Όχι"" για να ακυρώσετε την ενέργεια.", 0 + 64, "Aπαιτείται ενέργεια από το χρήστη...")
+                           & "•  Πατήστε ""Όχι"" για να ακυρώσετε την ενέργεια.", MsgBoxStyle.Information, "Aπαιτείται ενέργεια από το χρήστη...")
                     Dim RegFileExec As New Process
                     ' Starting a .reg file opens it with its associated handler, which asks the
                     ' user to confirm the import. WaitForExit blocks until that closes, so the
@@ -76,7 +76,7 @@ Module mdlHelper
                     RegFileExec.Dispose()
                     Result = CStr(Registry.GetValue(FKeyPath, FKeyName, 0))
                     If Result = RV.ToString Then
-                        MsgBox("Οι ρυθμίσεις συμβατότητας αποθηκεύτηκαν με επιτυχία. Επανεκκινήστε την εφαρμογή σας.", 0 + 64)
+                        MsgBox("Οι ρυθμίσεις συμβατότητας αποθηκεύτηκαν με επιτυχία. Επανεκκινήστε την εφαρμογή σας.", MsgBoxStyle.Information)
                     End If
                 End If
                 ' This branch always returns False, even when the import succeeded, because the
@@ -90,14 +90,14 @@ Module mdlHelper
             ' False.
             ErrVal = Err.Number
             If ErrVal = 0 Then
-                MsgBox("Οι ρυθμίσεις συμβατότητας αποθηκεύτηκαν με επιτυχία. Επανεκκινήστε την εφαρμογή σας.", 0 + 64)
+                MsgBox("Οι ρυθμίσεις συμβατότητας αποθηκεύτηκαν με επιτυχία. Επανεκκινήστε την εφαρμογή σας.", MsgBoxStyle.Information)
                 Return True
             Else
                 Return False
             End If
 
         Else
-            MsgBox("Οι ρυθμίσεις συμβατότητας έχουν ήδη επιλεγεί.", 0 + 64)
+            MsgBox("Οι ρυθμίσεις συμβατότητας έχουν ήδη επιλεγεί.", MsgBoxStyle.Information)
             ErrVal = Err.Number
             Return (ErrVal = 0)
         End If
