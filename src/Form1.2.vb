@@ -92,8 +92,7 @@ Partial Public Class Form1
             My.Settings.Skins = 1
             My.Settings.Save()
         End If
-        Dim usrSkin As Integer = My.Settings.Skins
-        Me.edSetSkin.EditValue = usrSkin
+        Me.edSetSkin.EditValue = My.Settings.Skins
     End Sub
 
     Public Function setAppSkin(ByVal usrSkin As Integer) As Boolean

@@ -101,9 +101,8 @@ Partial Public Class Form1
             EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
             EdRow.Height = 21
             EdRow.Properties.Caption = "Α.Φ.Μ"
-            strTitle = EdRow.Properties.Caption
             EdRow.Properties.ImageIndex = 1
-            EdRow.Properties.Value = CStr(XmlNode1.InnerText)
+            EdRow.Properties.Value = XmlNode1.InnerText
             strTitle = EdRow.Properties.Caption
             strValue = TryCast(EdRow.Properties.Value, String)
             'make HTML
@@ -424,7 +423,7 @@ Partial Public Class Form1
         ' With no activity elements the list is empty. Both loops below then run zero times,
         ' and only the spacer row and the header are shown.
         Activities = xmlDoc.GetElementsByTagName("m:RgWsPublicFirmActRtUser")
-        If Activities Is Nothing = False Then
+        If Activities IsNot Nothing Then
             Dim rowActivityEmpty As EditorRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
             rowActivityEmpty.Appearance.BackColor = Color.White
             rowActivityEmpty.Appearance.BorderColor = Color.White
@@ -475,7 +474,6 @@ Partial Public Class Form1
 
                                 XmlNodeKatΔραστηριότητα.ChildRows.Add(EdRow)
                             ElseIf XmlNode1.Name = "m:firmActKindDescr" Then
-                                XmlNode1 = XmlNodee.ChildNodes.Item(k)
                                 EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
                                 EdRow.Height = 21
                                 EdRow.Properties.ImageIndex = 1
@@ -489,7 +487,6 @@ Partial Public Class Form1
 
                                 XmlNodeKatΔραστηριότητα.ChildRows.Add(EdRow)
                             ElseIf XmlNode1.Name = "m:firmActCode" Then
-                                XmlNode1 = XmlNodee.ChildNodes.Item(k)
                                 EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
                                 EdRow.Height = 21
                                 EdRow.Properties.ImageIndex = 1
@@ -556,7 +553,6 @@ Partial Public Class Form1
                             XmlNodeDevTemp.ChildRows.Add(EdRow)
 
                         ElseIf XmlNode1.Name = "m:firmActKindDescr" Then
-                            XmlNode1 = XmlNodee.ChildNodes.Item(k)
                             EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
                             EdRow.Height = 21
                             EdRow.Properties.ImageIndex = 1
@@ -570,7 +566,6 @@ Partial Public Class Form1
                             XmlNodeDevTemp.ChildRows.Add(EdRow)
 
                         ElseIf XmlNode1.Name = "m:firmActCode" Then
-                            XmlNode1 = XmlNodee.ChildNodes.Item(k)
                             EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
                             EdRow.Height = 21
                             EdRow.Properties.ImageIndex = 1

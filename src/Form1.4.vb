@@ -31,17 +31,15 @@ Partial Public Class Form1
         ' nothing.
         If Len(strHtml) > 0 Then
             Dim sDlg As New SaveFileDialog()
-            Dim FNameFromRepose As String
             Try
                 ' expRow is expanded first so its child rows are part of the export. Any error
                 ' here is ignored and the export still goes ahead.
                 expRow.Expanded = True
             Catch ex As Exception
             End Try
-            FNameFromRepose = GetValidFileName(SearchName)
             sDlg.AddExtension = True
             sDlg.Filter = "Αρχεία Κειμένου|*.txt"
-            sDlg.FileName = FNameFromRepose
+            sDlg.FileName = GetValidFileName(SearchName)
             If sDlg.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                 Try
                     VGridControl1.Export(ExportTarget.Text, sDlg.FileName)
@@ -55,14 +53,12 @@ Partial Public Class Form1
     Private Sub cmdExportAsCsv_ItemClick(sender As Object, e As ItemClickEventArgs) Handles cmdExportAsCsv.ItemClick
         If Len(strHtml) > 0 Then
             Dim sDlg As New SaveFileDialog()
-            Dim FNameFromRepose As String
             Try
                 expRow.Expanded = True
             Catch ex As Exception
             End Try
             sDlg.AddExtension = True
-            FNameFromRepose = GetValidFileName(SearchName)
-            sDlg.FileName = FNameFromRepose
+            sDlg.FileName = GetValidFileName(SearchName)
             sDlg.Filter = "Αρχεία Κειμένου (*.csv)|*.csv"
             If sDlg.ShowDialog = System.Windows.Forms.DialogResult.OK Then
                 Try
@@ -77,14 +73,12 @@ Partial Public Class Form1
     Private Sub cmdExportAsPdf_ItemClick(sender As Object, e As ItemClickEventArgs) Handles cmdExportAsPdf.ItemClick
         If Len(strHtml) > 0 Then
             Dim sDlg As New SaveFileDialog()
-            Dim FNameFromRepose As String
             Try
                 expRow.Expanded = True
             Catch ex As Exception
             End Try
             sDlg.AddExtension = True
-            FNameFromRepose = GetValidFileName(SearchName)
-            sDlg.FileName = FNameFromRepose
+            sDlg.FileName = GetValidFileName(SearchName)
             sDlg.Filter = "Αρχεία Κειμένου|*.pdf"
             If sDlg.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                 ' The file name is copied out before the dialog is disposed, because the dialog is
@@ -156,8 +150,7 @@ Partial Public Class Form1
             If edReqAFM.EditValue Is Nothing Then
                 edReqAFM.Visibility = BarItemVisibility.Always
                 BarStaticItemWait.Visibility = BarItemVisibility.Never
-                Dim strMsg1 = "Συμπληρώστε το ΑΦΜ προς αναζήτηση για να συνεχίσετε."
-                MsgBox(strMsg1, MsgBoxStyle.Information, "Smart Search")
+                MsgBox("Συμπληρώστε το ΑΦΜ προς αναζήτηση για να συνεχίσετε.", MsgBoxStyle.Information, "Smart Search")
                 Return False
             Else
                 mAFM = edReqAFM.EditValue.ToString
@@ -166,8 +159,7 @@ Partial Public Class Form1
         ' The tax ID is validated before any credentials go into the request, so an invalid ID
         ' never reaches the network.
         If IsValidAFM(mAFM) = False Then
-            Dim strMsg1 = "Το ΑΦΜ που συμπληρώσατε δεν είναι σωστό!"
-            MsgBox(strMsg1, MsgBoxStyle.Information, "Smart Search")
+            MsgBox("Το ΑΦΜ που συμπληρώσατε δεν είναι σωστό!", MsgBoxStyle.Information, "Smart Search")
             Return False
         End If
         If DirectCast(edSetSkin.EditValue, Integer) = 3 Then
@@ -302,8 +294,7 @@ Partial Public Class Form1
         If VGridControl1.Rows.Count > 0 Then
             ' The address is built as "postal code street number, area", with each part trimmed;
             ' for example "12345", "Main", "7", "North" gives "12345 Main 7, North".
-            Dim strAdddress As String = Trim(SearchPostalCode) & " " & Trim(searchStreet) & " " & Trim(SearchNumber) & ", " & Trim(SearchArea)
-            GoogleTextMaps.EditValue = strAdddress
+            GoogleTextMaps.EditValue = Trim(SearchPostalCode) & " " & Trim(searchStreet) & " " & Trim(SearchNumber) & ", " & Trim(SearchArea)
         End If
     End Sub
     ' **********************************************************
@@ -463,8 +454,7 @@ Partial Public Class Form1
         If RepairUrl() = Nothing Then
             Exit Sub
         Else
-            Dim strUrl As String = RepairUrl()
-            WebBrowser1.Navigate(strUrl)
+            WebBrowser1.Navigate(RepairUrl())
         End If
     End Sub
     ' -------------------------------------------------
@@ -495,8 +485,7 @@ Partial Public Class Form1
             If RepairUrl() = Nothing Then
                 Exit Sub
             Else
-                Dim strUrl As String = RepairUrl()
-                WebBrowser1.Navigate(strUrl)
+                WebBrowser1.Navigate(RepairUrl())
             End If
         End If
     End Sub

@@ -14,15 +14,11 @@ Imports DevExpress.XtraBars.Ribbon
 Partial Public Class Form1
     Inherits DevExpress.XtraBars.Ribbon.RibbonForm
 
-    'Required by the Windows Form Designer
-
     Private Sub RepositoryItemTextMaps_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles RepositoryItemTextMaps.KeyDown
 
         ' KeyData includes modifiers, so Shift+Enter or Ctrl+Enter don't start a search.
         If e.KeyData = WinForms.Keys.Enter Then
-            Dim queryParameters As String = Nothing
-            queryParameters = (TryCast(sender, DevExpress.XtraEditors.TextEdit)).Text
-            queryParameters = EncodeURL(queryParameters)
+            Dim queryParameters As String = EncodeURL(TryCast(sender, DevExpress.XtraEditors.TextEdit).Text)
             Dim url As String = "http://maps.google.gr/maps?q=" & queryParameters & "&hl=el&ie=UTF8&=m&z=17"
             WebBrowser1.Navigate(url)
         End If
@@ -32,9 +28,7 @@ Partial Public Class Form1
     Private Sub RepositoryItemTextNormal_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles RepositoryItemTextNormal.KeyDown
 
         If e.KeyData = WinForms.Keys.Enter Then
-            Dim queryParameters As String = Nothing
-            queryParameters = (TryCast(sender, DevExpress.XtraEditors.TextEdit)).Text
-            queryParameters = EncodeURL(queryParameters)
+            Dim queryParameters As String = EncodeURL(TryCast(sender, DevExpress.XtraEditors.TextEdit).Text)
             Dim url As String = "https://www.google.gr/#q=" & queryParameters
             WebBrowser1.Navigate(url)
         End If
@@ -44,9 +38,7 @@ Partial Public Class Form1
     Private Sub RepositoryItemTextYouTube_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles RepositoryItemTextYouTube.KeyDown
 
         If e.KeyData = WinForms.Keys.Enter Then
-            Dim queryParameters As String = Nothing
-            queryParameters = (TryCast(sender, DevExpress.XtraEditors.TextEdit)).Text
-            queryParameters = EncodeURL(queryParameters)
+            Dim queryParameters As String = EncodeURL(TryCast(sender, DevExpress.XtraEditors.TextEdit).Text)
             Dim url As String = "http://www.youtube.com/results?search_query=" & queryParameters
             WebBrowser1.Navigate(url)
         End If
@@ -159,7 +151,7 @@ Partial Public Class Form1
     Private Sub DockPanel3_ClosingPanel(ByVal sender As Object, ByVal e As DevExpress.XtraBars.Docking.DockPanelCancelEventArgs) Handles DockPanel3.ClosingPanel
         ' Refuses to close the news panel. It can only be hidden or auto-hidden by code or
         ' docking.
-        e.Cancel = CType(e, DevExpress.XtraBars.Docking.DockPanelEventArgs).Panel Is DockPanel3
+        e.Cancel = e.Panel Is DockPanel3
     End Sub
 
     ''' <summary>
@@ -491,8 +483,7 @@ Partial Public Class Form1
     Private Sub DockPanel2_DockChanged(sender As Object, e As EventArgs) Handles DockPanel2.DockChanged
 
         Try
-            Dim barWidth As Integer = 0
-            barWidth = DockPanel3.Width
+            Dim barWidth As Integer = DockPanel3.Width
             Dim panel As DevExpress.XtraBars.Docking.DockPanel = TryCast(sender, DevExpress.XtraBars.Docking.DockPanel)
             If panel.Dock = DevExpress.XtraBars.Docking.DockingStyle.Fill Then
                 ' In Fill mode the float size becomes the form minus the news panel width and the
@@ -510,8 +501,7 @@ Partial Public Class Form1
     Private Sub DockPanel1_DockChanged(sender As Object, e As EventArgs) Handles DockPanel1.DockChanged
 
         Try
-            Dim barWidth As Integer = 0
-            barWidth = DockPanel3.Width
+            Dim barWidth As Integer = DockPanel3.Width
             Dim panel As DevExpress.XtraBars.Docking.DockPanel = TryCast(sender, DevExpress.XtraBars.Docking.DockPanel)
             If panel.Dock = DevExpress.XtraBars.Docking.DockingStyle.Fill Then
                 ' Same sizing as DockPanel2: form size less the news panel width and the ribbon
@@ -587,7 +577,6 @@ Partial Public Class Form1
 
             ' 96 DPI counts as 100 percent, so 144 DPI gives 150.
             Dim CurrentDPI As Double = iHTMScreen.deviceXDPI * 100 / 96
-            Dim CurrentTrackValue As Integer = CInt(ZoomTrackBarControl1.EditValue)
 
             ' Cleared while the track bar is set from code, so EditValueChanged doesn't send the
             ' same zoom back to the browser.

@@ -19,7 +19,7 @@ Partial Public Class Form1
 
         Dim client As New Net.WebClient()
         client.Headers.Add("user-agent", "Mozilla/5.0 (Windows NT 6.1; WOW64; rv:25.0) Gecko/20100101 Firefox/25.0")
-        Dim index As Integer = Await CheckForNews(infoUrl, client)
+        Await CheckForNews(infoUrl, client)
     End Function
 
     Private Enum execOpt
@@ -42,10 +42,9 @@ Partial Public Class Form1
     ''' </summary>
     Private Async Function CheckForNews(url As String, client As WebClient) As Task(Of Integer)
         Try
-            Dim bytes As Byte() = Nothing
             ' When started on the UI thread, the await resumes there, so the ribbon and panels can
             ' be updated directly.
-            bytes = Await client.DownloadDataTaskAsync(New Uri(url))
+            Dim bytes As Byte() = Await client.DownloadDataTaskAsync(New Uri(url))
             SetPanelAndNews(bytes)
             Return 1
 

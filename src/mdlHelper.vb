@@ -49,10 +49,9 @@ Module mdlHelper
                 RV = 11000
         End Select
 
-        Dim Result As String = Nothing
         ' The default 0 makes a missing value compare as "0", and a missing key gives Nothing, so
         ' either is written.
-        Result = CStr(Registry.GetValue(FKeyPath, FKeyName, 0))
+        Dim Result As String = CStr(Registry.GetValue(FKeyPath, FKeyName, 0))
 
         If Result <> RV.ToString Then
             ' From here on, errors do not throw. Each step is judged by reading Err.Number, so any
@@ -67,7 +66,7 @@ Module mdlHelper
                            & vbLf & vbLf & "Στο Παράθυρο διαλόγου του Επεξεργαστή Μητρώου που θα ακολουθήσει :" & vbLf & vbLf _
                            & "•  Πατήστε ""Ναι"" για να αποθηκεύσετε τη ρύθμιση." & vbLf _
                            & "•  Πατήστε ""Όχι"" για να ακυρώσετε την ενέργεια.", MsgBoxStyle.Information, "Aπαιτείται ενέργεια από το χρήστη...")
-                    Dim RegFileExec As New Process
+                    Dim RegFileExec As Process
                     ' Starting a .reg file opens it with its associated handler, which asks the
                     ' user to confirm the import. WaitForExit blocks until that closes, so the
                     ' value can be read back afterwards.
