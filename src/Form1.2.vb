@@ -214,7 +214,7 @@ Partial Public Class Form1
 
 
 
-    Private Sub BarButtonItem2_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarCmdSubmit.ItemClick
+    Private Sub BarCmdSubmit_ItemClick(sender As Object, e As ItemClickEventArgs) Handles BarCmdSubmit.ItemClick
 
 
         ' Cleared before Timer1 starts, so a submit never reuses the tax number from an earlier

@@ -13,20 +13,20 @@ Partial Public Class Form1
     Inherits DevExpress.XtraBars.Ribbon.RibbonForm
 
     ''' <summary>
-    ''' Fills the grid, an HTML table (strHtml) and a tab-separated text copy (strTemp) from one
+    ''' Fills the grid, an HTML table (strHtml) and a tab-separated text copy (strText) from one
     ''' registry response, so each field is appended to all three in the same order. The HTML is
     ''' written to a temp file and shown in WebBrowser2, and the directory and web search boxes
     ''' are cleared at the end.
     ''' </summary>
     Private Sub FillData(xmlDoc As XmlDocument)
         Dim Activities As XmlNodeList = Nothing
-        Dim RndYear As String = Nothing
-        Dim RndMonth As String = Nothing
-        Dim RndDay As String = Nothing
+        Dim DtYear As String = Nothing
+        Dim DtMonth As String = Nothing
+        Dim DtDay As String = Nothing
         Dim DtTemp As String = Nothing
         Dim EdRow As EditorRow
         Dim XmlNode1 As XmlNode = Nothing
-        Dim XmlNodee As XmlNode = Nothing
+        Dim activityNode As XmlNode = Nothing
         Dim rowMain As New CategoryRow()
         Dim MainActivityIndex As Integer = -1
         rowMain.Height = 21
@@ -35,7 +35,7 @@ Partial Public Class Form1
         ' own Try, and a missing tag skips only that field, so nothing from the previous
         ' lookup should be left behind when a tag is absent.
         VGridControl1.Rows.Clear()
-        strTemp = Nothing
+        strText = Nothing
         SearchKindOfFirm = Nothing
         SearchName = Nothing
         strName = Nothing
@@ -54,7 +54,7 @@ Partial Public Class Form1
 
         rowMain.Properties.Caption = "Στοιχεία Επιτηδευματία"
         rowMain.Properties.ImageIndex = 0
-        strTemp &= rowMain.Properties.Caption & vbTab & vbCrLf
+        strText &= rowMain.Properties.Caption & vbTab & vbCrLf
         ' Only the HTML header carries the retrieval date. The text copy gets the caption
         ' alone.
         strHtml &= "<tr><td style=""text-align: center;background-color:#808080;color:white"" colspan=""2"">" & rowMain.Properties.Caption & " - Ημερομηνία ανάκτησης: " & Date.Now.ToShortDateString & "</td></tr>"
@@ -107,7 +107,7 @@ Partial Public Class Form1
             strValue = TryCast(EdRow.Properties.Value, String)
             'make HTML
             strHtml &= "<tr><td style=""width: 200px;"">" + strTitle & "</td><td>'" & WebUtility.HtmlEncode(strValue) & "</td></tr>"
-            strTemp &= EdRow.Properties.Caption & ":" & vbTab & strValue & vbCrLf
+            strText &= EdRow.Properties.Caption & ":" & vbTab & strValue & vbCrLf
             rowMain.ChildRows.Add(EdRow)
         Catch ex As Exception
         End Try
@@ -129,7 +129,7 @@ Partial Public Class Form1
             ' SearchName takes the cleaned name, and the check after the legal-form block may
             ' shorten it.
             SearchName = strValue
-            strTemp &= EdRow.Properties.Caption & ":" & vbTab & strValue & vbCrLf
+            strText &= EdRow.Properties.Caption & ":" & vbTab & strValue & vbCrLf
             rowMain.ChildRows.Add(EdRow)
         Catch ex As Exception
         End Try
@@ -145,7 +145,7 @@ Partial Public Class Form1
             strValue = TryCast(EdRow.Properties.Value, String)
             'make HTML
             strHtml &= "<tr><td>" + strTitle & "</td><td>" & WebUtility.HtmlEncode(strValue) & "</td></tr>"
-            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
+            strText &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
             rowMain.ChildRows.Add(EdRow)
         Catch ex As Exception
         End Try
@@ -161,7 +161,7 @@ Partial Public Class Form1
             strValue = TryCast(EdRow.Properties.Value, String)
             'make HTML
             strHtml &= "<tr><td>" + strTitle & "</td><td>" & WebUtility.HtmlEncode(strValue) & "</td></tr>"
-            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
+            strText &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
             rowMain.ChildRows.Add(EdRow)
         Catch ex As Exception
         End Try
@@ -169,18 +169,18 @@ Partial Public Class Form1
         ' The date parts are reset so nothing from an earlier block can reach DateSerial.
         Try
             DtTemp = Nothing
-            RndYear = Nothing
-            RndMonth = Nothing
-            RndDay = Nothing
+            DtYear = Nothing
+            DtMonth = Nothing
+            DtDay = Nothing
             XmlNode1 = xmlDoc.GetElementsByTagName("m:registDate")(0)
             DtTemp = XmlNode1.InnerText
             ' The date text is read as fixed positions yyyy-mm-dd. For "2015-03-07" this gives
             ' year "2015", month "03" and day "07". DateSerial converts them, and the result
             ' is shown in the current culture's short date format.
             If Trim(DtTemp) <> Nothing Then
-                RndYear = Strings.Left(DtTemp, 4)
-                RndMonth = Mid(DtTemp, 6, 2)
-                RndDay = Mid(DtTemp, 9, 2)
+                DtYear = Strings.Left(DtTemp, 4)
+                DtMonth = Mid(DtTemp, 6, 2)
+                DtDay = Mid(DtTemp, 9, 2)
             End If
             EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
             EdRow.Height = 21
@@ -189,12 +189,12 @@ Partial Public Class Form1
             If Trim(DtTemp) <> Nothing Then
                 ' If a part is not numeric, DateSerial throws and the row is never added,
                 ' because the Add comes after this.
-                EdRow.Properties.Value = DateSerial(RndYear, RndMonth, RndDay).ToShortDateString
+                EdRow.Properties.Value = DateSerial(DtYear, DtMonth, DtDay).ToShortDateString
                 strTitle = EdRow.Properties.Caption
                 strValue = TryCast(EdRow.Properties.Value, String)
                 'make HTML
                 strHtml &= "<tr><td>" + strTitle & "</td><td>" & strValue & "</td></tr>"
-                strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
+                strText &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
 
             End If
             ' The registration-date row goes into the grid even when the date is blank. In
@@ -204,17 +204,17 @@ Partial Public Class Form1
         End Try
 
         Try
-            RndYear = Nothing
-            RndMonth = Nothing
-            RndDay = Nothing
+            DtYear = Nothing
+            DtMonth = Nothing
+            DtDay = Nothing
             DtTemp = Nothing
 
             XmlNode1 = xmlDoc.GetElementsByTagName("m:stopDate")(0)
             DtTemp = XmlNode1.InnerText
             If Trim(DtTemp) <> Nothing Then
-                RndYear = Strings.Left(DtTemp, 4)
-                RndMonth = Mid(DtTemp, 6, 2)
-                RndDay = Mid(DtTemp, 9, 2)
+                DtYear = Strings.Left(DtTemp, 4)
+                DtMonth = Mid(DtTemp, 6, 2)
+                DtDay = Mid(DtTemp, 9, 2)
             End If
             EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
             EdRow.Height = 21
@@ -223,7 +223,7 @@ Partial Public Class Form1
             ' Unlike the registration date, the stop-date row is always written to the HTML
             ' and the text copy, with an empty value when there is no date.
             If Trim(DtTemp) <> Nothing Then
-                EdRow.Properties.Value = DateSerial(RndYear, RndMonth, RndDay).ToShortDateString
+                EdRow.Properties.Value = DateSerial(DtYear, DtMonth, DtDay).ToShortDateString
             Else
                 EdRow.Properties.Value = Nothing
             End If
@@ -231,7 +231,7 @@ Partial Public Class Form1
             strValue = TryCast(EdRow.Properties.Value, String)
             'make HTML
             strHtml &= "<tr><td>" + strTitle & "</td><td>" & strValue & "</td></tr>"
-            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
+            strText &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
             rowMain.ChildRows.Add(EdRow)
         Catch ex As Exception
         End Try
@@ -249,7 +249,7 @@ Partial Public Class Form1
             strHtml &= "<tr><td>" + strTitle & "</td><td>" & WebUtility.HtmlEncode(strValue) & "</td></tr>"
             ' SearchCommerTitle takes the grid value itself, which is the raw InnerText.
             SearchCommerTitle = EdRow.Properties.Value
-            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
+            strText &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
             rowMain.ChildRows.Add(EdRow)
         Catch ex As Exception
         End Try
@@ -268,7 +268,7 @@ Partial Public Class Form1
             strValue = TryCast(EdRow.Properties.Value, String)
             'make HTML
             strHtml &= "<tr><td>" + strTitle & "</td><td>" & WebUtility.HtmlEncode(strValue) & "</td></tr>"
-            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
+            strText &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
             rowMain.ChildRows.Add(EdRow)
         Catch ex As Exception
         End Try
@@ -292,7 +292,7 @@ Partial Public Class Form1
             strValue = TryCast(EdRow.Properties.Value, String)
             'make HTML
             strHtml &= "<tr><td>" + strTitle & "</td><td>" & WebUtility.HtmlEncode(strValue) & "</td></tr>"
-            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
+            strText &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
             rowMain.ChildRows.Add(EdRow)
         Catch ex As Exception
         End Try
@@ -308,22 +308,22 @@ Partial Public Class Form1
             strValue = TryCast(EdRow.Properties.Value, String)
             'make HTML
             strHtml &= "<tr><td>" + strTitle & "</td><td>" & WebUtility.HtmlEncode(strValue) & "</td></tr>"
-            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
+            strText &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
             rowMain.ChildRows.Add(EdRow)
         Catch ex As Exception
         End Try
 
         ' The address category is built here but is attached to rowMain only after all four
         ' address fields, so it appears below the business details.
-        Dim InsideTableNode As CategoryRow = New CategoryRow()
-        InsideTableNode.Height = 21
-        InsideTableNode.Properties.Caption = "Διεύθυνση Επιχείρησης"
-        InsideTableNode.Properties.ImageIndex = 2
-        strTitle = InsideTableNode.Properties.Caption
-        strValue = TryCast(InsideTableNode.Properties.Value, String)
+        Dim rowAddress As CategoryRow = New CategoryRow()
+        rowAddress.Height = 21
+        rowAddress.Properties.Caption = "Διεύθυνση Επιχείρησης"
+        rowAddress.Properties.ImageIndex = 2
+        strTitle = rowAddress.Properties.Caption
+        strValue = TryCast(rowAddress.Properties.Value, String)
         'make HTML
         strHtml &= "<tr><td style=""background-color:#F0F0F0;"">" + strTitle & "</td><td style=""background-color:#F0F0F0;"">" & strValue & "</td></tr>"
-        strTemp &= InsideTableNode.Properties.Caption & vbTab & vbCrLf
+        strText &= rowAddress.Properties.Caption & vbTab & vbCrLf
 
         Try
             XmlNode1 = xmlDoc.GetElementsByTagName("m:postalAddress")(0)
@@ -340,8 +340,8 @@ Partial Public Class Form1
             ' when their tag is present. Otherwise they stay Nothing from the reset at the
             ' top.
             searchStreet = EdRow.Properties.Value
-            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
-            InsideTableNode.ChildRows.Add(EdRow)
+            strText &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
+            rowAddress.ChildRows.Add(EdRow)
         Catch ex As Exception
         End Try
 
@@ -357,8 +357,8 @@ Partial Public Class Form1
             'make HTML
             strHtml &= "<tr><td>" + strTitle & "</td><td>" & WebUtility.HtmlEncode(strValue) & "</td></tr>"
             SearchNumber = EdRow.Properties.Value
-            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
-            InsideTableNode.ChildRows.Add(EdRow)
+            strText &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
+            rowAddress.ChildRows.Add(EdRow)
         Catch ex As Exception
         End Try
 
@@ -374,8 +374,8 @@ Partial Public Class Form1
             'make HTML
             strHtml &= "<tr><td>" + strTitle & "</td><td>" & WebUtility.HtmlEncode(strValue) & "</td></tr>"
             SearchArea = EdRow.Properties.Value
-            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
-            InsideTableNode.ChildRows.Add(EdRow)
+            strText &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
+            rowAddress.ChildRows.Add(EdRow)
         Catch ex As Exception
         End Try
 
@@ -391,20 +391,20 @@ Partial Public Class Form1
             'make HTML
             strHtml &= "<tr><td>" + strTitle & "</td><td>" & WebUtility.HtmlEncode(strValue) & "</td></tr>"
             SearchPostalCode = EdRow.Properties.Value
-            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
-            InsideTableNode.ChildRows.Add(EdRow)
+            strText &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
+            rowAddress.ChildRows.Add(EdRow)
 
             ' The blank white spacer row is inside the postcode Try, so it appears only when
             ' m:postalZipCode was read.
-            InsideTableNode.Height = 21
+            rowAddress.Height = 21
             EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
             EdRow.Appearance.BackColor = Color.White
             EdRow.Appearance.BorderColor = Color.White
-            InsideTableNode.ChildRows.Add(EdRow)
+            rowAddress.ChildRows.Add(EdRow)
 
         Catch ex As Exception
         End Try
-        rowMain.ChildRows.Add(InsideTableNode)
+        rowMain.ChildRows.Add(rowAddress)
 
         ' ΔΡΑΣΤΗΡΙΟΤΗΤΕΣ
         Dim rowActivity As CategoryRow = New CategoryRow()
@@ -417,7 +417,7 @@ Partial Public Class Form1
 
         'make HTML
         strHtml &= "<tr><td style=""text-align: center;background-color:#808080;color:white"" colspan=""2"">" & "Δραστηριότητες" & "</td></tr>"
-        strTemp &= rowActivity.Properties.Caption & vbTab & " " & vbCrLf
+        strText &= rowActivity.Properties.Caption & vbTab & " " & vbCrLf
 
 
         ' With no activity elements the list is empty. Both loops below then run zero times,
@@ -429,34 +429,34 @@ Partial Public Class Form1
             rowActivityEmpty.Appearance.BorderColor = Color.White
             rowActivity.ChildRows.Add(rowActivityEmpty)
 
-            Dim XmlNodeKatΔραστηριότητα As CategoryRow = Nothing
+            Dim rowMainActivity As CategoryRow = Nothing
             Dim i As Integer
 
             ' The first pass looks for the first activity whose m:firmActKind is "1" and shows
             ' it as "Κύρια Δραστηριότητα" ahead of the rest. Only that first match is treated
             ' as main.
             For i = 0 To Activities.Count - 1
-                XmlNodee = Activities.Item(i)
+                activityNode = Activities.Item(i)
                 Dim j As Integer
-                For j = 0 To XmlNodee.ChildNodes.Count - 1
-                    XmlNode1 = XmlNodee.ChildNodes.Item(j)
+                For j = 0 To activityNode.ChildNodes.Count - 1
+                    XmlNode1 = activityNode.ChildNodes.Item(j)
                     If XmlNode1.Name = "m:firmActKind" AndAlso XmlNode1.InnerText = "1" Then ' κύριες δραστηριότητες
-                        XmlNodeKatΔραστηριότητα = New CategoryRow()
-                        XmlNodeKatΔραστηριότητα.Height = 21
-                        XmlNodeKatΔραστηριότητα.Properties.Caption = "Κύρια Δραστηριότητα"
-                        XmlNodeKatΔραστηριότητα.Properties.ImageIndex = 3
-                        strTitle = XmlNodeKatΔραστηριότητα.Properties.Caption
-                        strValue = TryCast(XmlNodeKatΔραστηριότητα.Properties.Value, String)
+                        rowMainActivity = New CategoryRow()
+                        rowMainActivity.Height = 21
+                        rowMainActivity.Properties.Caption = "Κύρια Δραστηριότητα"
+                        rowMainActivity.Properties.ImageIndex = 3
+                        strTitle = rowMainActivity.Properties.Caption
+                        strValue = TryCast(rowMainActivity.Properties.Value, String)
                         'make HTML
                         strHtml &= "<tr><td style=""background-color:#F0F0F0;"">" + strTitle & "</td><td style=""background-color:#F0F0F0;"">" & strValue & "</td></tr>"
-                        strTemp &= XmlNodeKatΔραστηριότητα.Properties.Caption & vbTab & " " & vbCrLf
+                        strText &= rowMainActivity.Properties.Caption & vbTab & " " & vbCrLf
                         Dim k As Integer
                         ' The inner scan rereads all child nodes from the start. Description,
                         ' kind and code are therefore added in the order they appear in the
                         ' XML, wherever m:firmActKind sits among them.
-                        For k = 0 To XmlNodee.ChildNodes.Count - 1
+                        For k = 0 To activityNode.ChildNodes.Count - 1
 
-                            XmlNode1 = XmlNodee.ChildNodes.Item(k)
+                            XmlNode1 = activityNode.ChildNodes.Item(k)
                             If XmlNode1.Name = "m:firmActDescr" Then
                                 EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
                                 EdRow.Height = 21
@@ -470,9 +470,9 @@ Partial Public Class Form1
                                 ' SearchKindOfFirm comes only from the main activity's
                                 ' description. With no main activity it stays Nothing.
                                 SearchKindOfFirm = EdRow.Properties.Value
-                                strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
+                                strText &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
 
-                                XmlNodeKatΔραστηριότητα.ChildRows.Add(EdRow)
+                                rowMainActivity.ChildRows.Add(EdRow)
                             ElseIf XmlNode1.Name = "m:firmActKindDescr" Then
                                 EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
                                 EdRow.Height = 21
@@ -483,9 +483,9 @@ Partial Public Class Form1
                                 strValue = TryCast(EdRow.Properties.Value, String)
                                 'make HTML
                                 strHtml &= "<tr><td>" + strTitle & "</td><td>" & WebUtility.HtmlEncode(strValue) & "</td></tr>"
-                                strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
+                                strText &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
 
-                                XmlNodeKatΔραστηριότητα.ChildRows.Add(EdRow)
+                                rowMainActivity.ChildRows.Add(EdRow)
                             ElseIf XmlNode1.Name = "m:firmActCode" Then
                                 EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
                                 EdRow.Height = 21
@@ -496,12 +496,12 @@ Partial Public Class Form1
                                 strValue = TryCast(EdRow.Properties.Value, String)
                                 'make HTML
                                 strHtml &= "<tr><td>" + strTitle & "</td><td>" & WebUtility.HtmlEncode(strValue) & "</td></tr>"
-                                strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
-                                XmlNodeKatΔραστηριότητα.ChildRows.Add(EdRow)
+                                strText &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
+                                rowMainActivity.ChildRows.Add(EdRow)
                             End If
                         Next
 
-                        rowActivity.ChildRows.Add(XmlNodeKatΔραστηριότητα)
+                        rowActivity.ChildRows.Add(rowMainActivity)
                         ' MainActivityIndex marks the one activity the second pass must skip.
                         ' Exit For leaves the child scan, and the check below leaves the outer
                         ' loop.
@@ -513,32 +513,32 @@ Partial Public Class Form1
                 If MainActivityIndex > -1 Then Exit For
             Next
 
-            ' Ar1 is incremented before use, so the other activities are numbered from #2. For
-            ' example, with three activities and the main one at index 1, index 0 becomes #2
-            ' and index 2 becomes #3. With no main activity, numbering still starts at #2.
-            Dim Ar1 As Integer = 1
+            ' activityNumber is incremented before use, so the other activities are numbered from
+            ' #2. For example, with three activities and the main one at index 1, index 0 becomes
+            ' #2 and index 2 becomes #3. With no main activity, numbering still starts at #2.
+            Dim activityNumber As Integer = 1
             For i = 0 To Activities.Count - 1
-                Dim XmlNodeDevTemp As CategoryRow
+                Dim rowOtherActivity As CategoryRow
 
                 ' When no main activity was found, MainActivityIndex is still -1, so every
                 ' activity is listed here.
                 If Not i = MainActivityIndex Then
-                    Ar1 = Ar1 + 1
-                    XmlNodee = Activities.Item(i)
-                    XmlNodeDevTemp = New CategoryRow()
-                    XmlNodeDevTemp.Height = 21
-                    XmlNodeDevTemp.Properties.Caption = "Δραστηριότητα #" & Ar1
-                    XmlNodeDevTemp.Properties.ImageIndex = 3
-                    strTitle = XmlNodeDevTemp.Properties.Caption
-                    strValue = TryCast(XmlNodeDevTemp.Properties.Value, String)
+                    activityNumber = activityNumber + 1
+                    activityNode = Activities.Item(i)
+                    rowOtherActivity = New CategoryRow()
+                    rowOtherActivity.Height = 21
+                    rowOtherActivity.Properties.Caption = "Δραστηριότητα #" & activityNumber
+                    rowOtherActivity.Properties.ImageIndex = 3
+                    strTitle = rowOtherActivity.Properties.Caption
+                    strValue = TryCast(rowOtherActivity.Properties.Value, String)
                     'make HTML
                     strHtml &= "<tr><td style=""background-color:#F0F0F0;"">" + strTitle & "</td><td style=""background-color:#F0F0F0;"">" & strValue & "</td></tr>"
-                    strTemp &= XmlNodeDevTemp.Properties.Caption & vbTab & " " & vbCrLf
+                    strText &= rowOtherActivity.Properties.Caption & vbTab & " " & vbCrLf
                     ' This uses the same field mapping as the main activity, but it does not
                     ' set SearchKindOfFirm.
-                    For k As Integer = 0 To XmlNodee.ChildNodes.Count - 1
+                    For k As Integer = 0 To activityNode.ChildNodes.Count - 1
 
-                        XmlNode1 = XmlNodee.ChildNodes.Item(k)
+                        XmlNode1 = activityNode.ChildNodes.Item(k)
                         If XmlNode1.Name = "m:firmActDescr" Then
                             EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
                             EdRow.Height = 21
@@ -549,8 +549,8 @@ Partial Public Class Form1
                             strValue = TryCast(EdRow.Properties.Value, String)
                             'make HTML
                             strHtml &= "<tr><td>" + strTitle & "</td><td>" & WebUtility.HtmlEncode(strValue) & "</td></tr>"
-                            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
-                            XmlNodeDevTemp.ChildRows.Add(EdRow)
+                            strText &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
+                            rowOtherActivity.ChildRows.Add(EdRow)
 
                         ElseIf XmlNode1.Name = "m:firmActKindDescr" Then
                             EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
@@ -562,8 +562,8 @@ Partial Public Class Form1
                             strValue = TryCast(EdRow.Properties.Value, String)
                             'make HTML
                             strHtml &= "<tr><td>" + strTitle & "</td><td>" & WebUtility.HtmlEncode(strValue) & "</td></tr>"
-                            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
-                            XmlNodeDevTemp.ChildRows.Add(EdRow)
+                            strText &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
+                            rowOtherActivity.ChildRows.Add(EdRow)
 
                         ElseIf XmlNode1.Name = "m:firmActCode" Then
                             EdRow = New DevExpress.XtraVerticalGrid.Rows.EditorRow()
@@ -575,12 +575,12 @@ Partial Public Class Form1
                             strValue = TryCast(EdRow.Properties.Value, String)
                             'make HTML
                             strHtml &= "<tr><td>" + strTitle & "</td><td>" & WebUtility.HtmlEncode(strValue) & "</td></tr>"
-                            strTemp &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
-                            XmlNodeDevTemp.ChildRows.Add(EdRow)
+                            strText &= EdRow.Properties.Caption & ":" & vbTab & TryCast(EdRow.Properties.Value, String) & vbCrLf
+                            rowOtherActivity.ChildRows.Add(EdRow)
 
                         End If
                     Next
-                    rowActivity.ChildRows.Add(XmlNodeDevTemp)
+                    rowActivity.ChildRows.Add(rowOtherActivity)
                 End If
             Next
         End If

@@ -192,7 +192,7 @@ Partial Public Class Form1
         request.ContentLength = bodydata.Length
         Dim reqStream As IO.Stream = Nothing
         Dim response As System.Net.HttpWebResponse = Nothing
-        Dim reponseDoc As New XmlDocument
+        Dim responseDoc As New XmlDocument
         Try
             ' A failure to send the request or to read its answer is handled here. It restores
             ' the request box and hides the wait label before returning False.
@@ -207,8 +207,8 @@ Partial Public Class Form1
             resStream.Close()
             ' With no resolver, DTDs and external entities in the response are not fetched while
             ' parsing.
-            reponseDoc.XmlResolver = Nothing
-            reponseDoc.LoadXml(responseMessage)
+            responseDoc.XmlResolver = Nothing
+            responseDoc.LoadXml(responseMessage)
         Catch ex As Exception
             If response IsNot Nothing Then response.Close()
             request = Nothing
@@ -217,7 +217,7 @@ Partial Public Class Form1
             BarStaticItemWait.Visibility = BarItemVisibility.Never
             Return False
         End Try
-        FillData(reponseDoc)
+        FillData(responseDoc)
         strXmlDoc = Nothing
         ' The request box and the wait label are put back to their idle state only after the grid
         ' has been filled.
@@ -255,7 +255,7 @@ Partial Public Class Form1
     End Sub
     ' --------------------------------------------------------------------------------
 #End Region
-#Region " WebBroser Navigate Funcs "
+#Region " WebBrowser Navigate Funcs "
 
     ' **********************************************************
     Private Sub OTEInsertName_ItemClick(sender As Object, e As ItemClickEventArgs) Handles OTEInsertName.ItemClick
@@ -349,7 +349,7 @@ Partial Public Class Form1
     End Sub
 #End Region
 
-    Private Sub BarButtonItem1_ItemClick(sender As Object, e As ItemClickEventArgs) Handles cmdClipAsTable.ItemClick
+    Private Sub cmdClipAsTable_ItemClick(sender As Object, e As ItemClickEventArgs) Handles cmdClipAsTable.ItemClick
         If Len(strHtml) > 0 Then
             Try
                 ' SelectAll followed by Copy puts the rendered WebBrowser2 page on the clipboard

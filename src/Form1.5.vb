@@ -198,8 +198,8 @@ Partial Public Class Form1
 
     Private Sub SetPanelAndNews(ByVal content() As Byte)
 
-        Dim ss As String = If(content Is Nothing, Nothing, System.Text.Encoding.UTF8.GetString(content))
-        Dim ssId As Integer = DirectCast(edSetSkin.EditValue, Integer)
+        Dim page As String = If(content Is Nothing, Nothing, System.Text.Encoding.UTF8.GetString(content))
+        Dim skinId As Integer = DirectCast(edSetSkin.EditValue, Integer)
 
         ' No content, or 100 bytes or fewer, is treated as no news: the panel is hidden and the
         ' caption reset.
@@ -212,34 +212,34 @@ Partial Public Class Form1
 
             ' Swaps system colour names in the page for fixed colours that match skins 1 to 6. Any
             ' other skin id leaves the page unchanged. Skins 4 to 6 keep #F0F0F0.
-            Select Case ssId
+            Select Case skinId
                 Case 1
-                    ss = Replace(ss, "activeborder", "#cfddee")
-                    ss = Replace(ss, "#F0F0F0", "#e4edf7")
-                    ss = Replace(ss, ":ActiveCaption;", ":#b3c8dd;")
-                    ss = Replace(ss, ":CaptionText;", ":#202020;")
+                    page = Replace(page, "activeborder", "#cfddee")
+                    page = Replace(page, "#F0F0F0", "#e4edf7")
+                    page = Replace(page, ":ActiveCaption;", ":#b3c8dd;")
+                    page = Replace(page, ":CaptionText;", ":#202020;")
                 Case 2
-                    ss = Replace(ss, "activeborder", "#eaedf1")
-                    ss = Replace(ss, "#F0F0F0", "#f4f6f8")
-                    ss = Replace(ss, ":ActiveCaption;", ":#d1d5d8;")
-                    ss = Replace(ss, ":CaptionText;", ":#202020;")
+                    page = Replace(page, "activeborder", "#eaedf1")
+                    page = Replace(page, "#F0F0F0", "#f4f6f8")
+                    page = Replace(page, ":ActiveCaption;", ":#d1d5d8;")
+                    page = Replace(page, ":CaptionText;", ":#202020;")
                 Case 3
-                    ss = Replace(ss, "activeborder", "#838383")
-                    ss = Replace(ss, "#F0F0F0", "#d4d2d3")
-                    ss = Replace(ss, ":ActiveCaption;", ":#626262;")
-                    ss = Replace(ss, ":CaptionText;", ":#ffffff;")
+                    page = Replace(page, "activeborder", "#838383")
+                    page = Replace(page, "#F0F0F0", "#d4d2d3")
+                    page = Replace(page, ":ActiveCaption;", ":#626262;")
+                    page = Replace(page, ":CaptionText;", ":#ffffff;")
                 Case 4
-                    ss = Replace(ss, "activeborder", "#c6c6c6")
-                    ss = Replace(ss, ":ActiveCaption;", ":#b1d6f0;")
-                    ss = Replace(ss, ":CaptionText;", ":#202020;")
+                    page = Replace(page, "activeborder", "#c6c6c6")
+                    page = Replace(page, ":ActiveCaption;", ":#b1d6f0;")
+                    page = Replace(page, ":CaptionText;", ":#202020;")
                 Case 5
-                    ss = Replace(ss, "activeborder", "#c6c6c6")
-                    ss = Replace(ss, ":ActiveCaption;", ":#b1d6f0;")
-                    ss = Replace(ss, ":CaptionText;", ":#202020;")
+                    page = Replace(page, "activeborder", "#c6c6c6")
+                    page = Replace(page, ":ActiveCaption;", ":#b1d6f0;")
+                    page = Replace(page, ":CaptionText;", ":#202020;")
                 Case 6
-                    ss = Replace(ss, "activeborder", "#ababab")
-                    ss = Replace(ss, ":ActiveCaption;", ":#b1d6f0;")
-                    ss = Replace(ss, ":CaptionText;", ":#202020;")
+                    page = Replace(page, "activeborder", "#ababab")
+                    page = Replace(page, ":ActiveCaption;", ":#b1d6f0;")
+                    page = Replace(page, ":CaptionText;", ":#202020;")
             End Select
 
             If DockPanel3.Visibility = DevExpress.XtraBars.Docking.DockVisibility.AutoHide Or DockPanel3.Visibility = DevExpress.XtraBars.Docking.DockVisibility.Hidden Then
@@ -249,7 +249,7 @@ Partial Public Class Form1
             ' The file is overwritten and closed before navigating, so the browser reads the
             ' finished page.
             Dim sw As New StreamWriter(htmFile, False)
-            sw.WriteLine(ss)
+            sw.WriteLine(page)
             sw.Close()
             NewsBrowser.Navigate(htmFile)
 
@@ -317,9 +317,9 @@ Partial Public Class Form1
             If NewsBrowser.Url.ToString.Contains("/news.html") = True Then
                 ' With no "slogan" element this throws and falls through to the Catch, which only
                 ' resets the panel on XP.
-                Dim signsary As String = d.GetElementById("slogan").InnerText
-                If Len(signsary) > 0 Then
-                    ribbonControl1.ApplicationCaption = "Smart Search - " & signsary
+                Dim slogan As String = d.GetElementById("slogan").InnerText
+                If Len(slogan) > 0 Then
+                    ribbonControl1.ApplicationCaption = "Smart Search - " & slogan
                 Else
                     ribbonControl1.ApplicationCaption = "Smart Search"
                 End If
@@ -537,7 +537,7 @@ Partial Public Class Form1
                 Try
                     ' wb is late bound, so this call resolves at run time. Any failure is
                     ' swallowed and the label keeps its old text.
-                    wb.ExecWB(Exec.OLECMDID_OPTICAL_ZOOM, execOpt.OLECMDEXECOPT_DONTPROMPTUSER, CInt(ZoomTrackBarControl1.EditValue), IntPtr.Zero)
+                    wb.ExecWB(OLECMDID.OLECMDID_OPTICAL_ZOOM, OLECMDEXECOPT.OLECMDEXECOPT_DONTPROMPTUSER, CInt(ZoomTrackBarControl1.EditValue), IntPtr.Zero)
                     ZoomLabel.Text = "Zoom: " & CInt(ZoomTrackBarControl1.EditValue) & "%"
                 Catch ex As Exception
 
@@ -570,13 +570,13 @@ Partial Public Class Form1
             If WebBrowser1.Document Is Nothing Then Exit Sub
 
             ' The window and screen interfaces are looked up once and reused on later calls.
-            If iHTMW2 Is Nothing Then
-                iHTMW2 = TryCast(WebBrowser1.Document.Window.DomWindow, IHTMLWindow2)
-                iHTMScreen = TryCast(iHTMW2.screen, IHTMLScreen2)
+            If htmlWindow Is Nothing Then
+                htmlWindow = TryCast(WebBrowser1.Document.Window.DomWindow, IHTMLWindow2)
+                htmlScreen = TryCast(htmlWindow.screen, IHTMLScreen2)
             End If
 
             ' 96 DPI counts as 100 percent, so 144 DPI gives 150.
-            Dim CurrentDPI As Double = iHTMScreen.deviceXDPI * 100 / 96
+            Dim CurrentDPI As Double = htmlScreen.deviceXDPI * 100 / 96
 
             ' Cleared while the track bar is set from code, so EditValueChanged doesn't send the
             ' same zoom back to the browser.

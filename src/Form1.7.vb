@@ -10,26 +10,26 @@ Partial Public Class Form1
     ''' An Async Sub cannot be awaited; the caller continues once the download is pending.
     ''' </summary>
     Public Async Sub StartProc()
-        Await CreateMultipleTasksAsync()
+        Await LoadNewsAsync()
 
 
     End Sub
 
-    Private Async Function CreateMultipleTasksAsync() As Task
+    Private Async Function LoadNewsAsync() As Task
 
         Dim client As New Net.WebClient()
         client.Headers.Add("user-agent", "Mozilla/5.0 (Windows NT 6.1; WOW64; rv:25.0) Gecko/20100101 Firefox/25.0")
         Await CheckForNews(infoUrl, client)
     End Function
 
-    Private Enum execOpt
+    Private Enum OLECMDEXECOPT
         OLECMDEXECOPT_DODEFAULT = 0
         OLECMDEXECOPT_PROMPTUSER = 1
         OLECMDEXECOPT_DONTPROMPTUSER = 2
         OLECMDEXECOPT_SHOWHELP = 3
     End Enum
 
-    Private Enum Exec
+    Private Enum OLECMDID
 
         ' Sets the current value within the range of the control
         OLECMDID_OPTICAL_ZOOM = 63

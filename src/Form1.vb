@@ -30,10 +30,10 @@ Partial Public Class Form1
     ''' These are mshtml COM interop types. Any code that touches them needs the mshtml interop
     ''' types available at run time.
     ''' </summary>
-    Private iHTMW2 As IHTMLWindow2
-    Private iHTMScreen As IHTMLScreen2
+    Private htmlWindow As IHTMLWindow2
+    Private htmlScreen As IHTMLScreen2
     Private expRow As CategoryRow
-    Private strTemp As String
+    Private strText As String
     ''' <summary>
     ''' The search text fields start as Nothing, not as an empty string. In VB, Nothing concatenates
     ''' as "" and compares equal to "" with =, but calling a String method on it throws.
