@@ -340,10 +340,10 @@ Partial Public Class Form1
     End Sub
     '  *********************************************************
     Private Sub GoogleSearchNormal_ItemClick(sender As Object, e As ItemClickEventArgs) Handles GoogleSearchNormal.ItemClick
-        Dim in_KindOfFirm As String = Nothing
+        Dim queryParameters As String = Nothing
         If GoogleTextNormal.EditValue <> Nothing Then
-            in_KindOfFirm = EncodeURL(GoogleTextNormal.EditValue)
-            Dim strUrl As String = "https://www.google.gr/#q=" & in_KindOfFirm
+            queryParameters = EncodeURL(GoogleTextNormal.EditValue)
+            Dim strUrl As String = "https://www.google.gr/#q=" & queryParameters
             WebBrowser1.Navigate(strUrl)
         End If
     End Sub
